@@ -47,7 +47,7 @@ Partial Module Module1
     End Function
 
 
-    Sub DatSave(ByRef acunt As Object)
+    Sub DatSave(ByRef acunt As Object, Optional ByVal rms3 As Boolean = False)
         Dim k As Short
         Dim ddt As Single
         Dim kti As Short
@@ -120,7 +120,7 @@ Partial Module Module1
         Next k
 
         '######3相片CT A･B出力##############
-        If Q(15) = 2 Or Q(15) = 3 Then
+        If rms3 Or Q(15) = 2 Or Q(15) = 3 Then
             ddt = Vrms3(0) / acunt
             FilePut(2, ddt)
             ddt = Vrms3(1) / acunt

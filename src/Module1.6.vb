@@ -75,10 +75,10 @@ Partial Module Module1
 
         ' *OPC? makes the instrument answer "1" when done. After 5 s the routine continues without
         ' that reply.
-        strtm = Timer
+        strtm = DateAndTime.Timer
         Do
             ads = RS_T_Red(GP)
-        Loop Until (ads = "1" Or Math.Abs(Timer - strtm) > 5)
+        Loop Until (ads = "1" Or Math.Abs(DateAndTime.Timer - strtm) > 5)
 
         ads = ""
 
@@ -86,10 +86,10 @@ Partial Module Module1
         Cmd = ":DISP:YMAG CH" & CH & ",X1_" & L & ";*OPC?"
         stsL = RS_wrt(RSAdrs(GP), Cmd)
 
-        strtm = Timer
+        strtm = DateAndTime.Timer
         Do
             ads = RS_T_Red(GP)
-        Loop Until (ads = "1" Or Math.Abs(Timer - strtm) > 5)
+        Loop Until (ads = "1" Or Math.Abs(DateAndTime.Timer - strtm) > 5)
     End Sub
 
     Sub BDftinput(ByRef k0 As Object, ByRef CH() As Short, ByRef d(,) As Single, ByRef MST As Single, ByRef MSE As Single,
@@ -158,9 +158,9 @@ Partial Module Module1
                 End If
 
                 Do
-                    strtm = Timer
+                    strtm = DateAndTime.Timer
                     Do
-                    Loop While Math.Abs(Timer - strtm) < 0.2 And RS_InBufferCount(GPIBCH(trp)) = 0
+                    Loop While Math.Abs(DateAndTime.Timer - strtm) < 0.2 And RS_InBufferCount(GPIBCH(trp)) = 0
                     If RS_InBufferCount(GPIBCH(trp)) > 0 Then
                         ' 403 bytes are 3 header bytes plus 200 two-byte samples, decoded below
                         ' from indices 3 to 402.
@@ -193,7 +193,7 @@ Partial Module Module1
                         er = 0
                         Do
                             Rsp = RS_T_Red(GP)
-                        Loop Until (Rsp = "1" Or Math.Abs(Timer - strtm) > 5)
+                        Loop Until (Rsp = "1" Or Math.Abs(DateAndTime.Timer - strtm) > 5)
 
                         If er > 3 Then GoTo RtnAbtErr1
 

@@ -21,10 +21,10 @@ Partial Module Module1
             Command = ":UNIT:RANG? CH" & G
             stsL = RS_wrt(RSAdrsI, Command) '#Bコマンドメッセージの出力
             RcvData = ""
-            t = Timer
+            t = DateAndTime.Timer
             Do
                 RcvData = RS_T_Red(GP) '#Bデータの受信
-            Loop Until RcvData <> "" Or Math.Abs(Timer - t) > 2
+            Loop Until RcvData <> "" Or Math.Abs(DateAndTime.Timer - t) > 2
             ' Skips the first four characters of the reply. An empty reply after the 2-second
             ' timeout gives 0.
             a = Val(Mid(RcvData, 5))
@@ -33,10 +33,10 @@ Partial Module Module1
             Command = ":DISP:YMAG? CH" & G
             stsL = RS_wrt(RSAdrsI, Command) '#Bコマンドメッセージの出力
             RcvData = ""
-            t = Timer
+            t = DateAndTime.Timer
             Do
                 RcvData = RS_T_Red(GP) '#Bデータの受信
-            Loop Until RcvData <> "" Or Math.Abs(Timer - t) > 2
+            Loop Until RcvData <> "" Or Math.Abs(DateAndTime.Timer - t) > 2
             If InStr(RcvData, "_") > 0 Then
                 ' Only one character after "_" is read, so b is a single digit.
                 b = Val(Mid(RcvData, InStr(RcvData, "_") + 1, 1))
@@ -59,10 +59,10 @@ Partial Module Module1
                 RSAdrsI = RSAdrs(GP) '#B通信先アドレス
                 Command = ":STAR;:STOP;*OPC?"
                 stsL = RS_wrt(RSAdrsI, Command) '#Bコマンドメッセージの出力
-                t = Timer
+                t = DateAndTime.Timer
                 Do
                     StrBuf = RS_T_Red(GP) '#Bデータの受信
-                Loop Until InStr(StrBuf, "1") > 0 Or Math.Abs(Timer - t) > 1 'ADCの測定終了をチェックする
+                Loop Until InStr(StrBuf, "1") > 0 Or Math.Abs(DateAndTime.Timer - t) > 1 'ADCの測定終了をチェックする
             End If
         Loop
     End Function

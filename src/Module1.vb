@@ -325,4 +325,84 @@ s03:
         ' X and Y are scaled by P1WS and P1HS into drawing coordinates.
         h1.DrawString(pr, Form03.Font, k3, X * P1WS, Y * P1HS)
     End Sub
+    ''' <summary>
+    ''' The sample index of the first rising zero crossing of channel CH of recorder GP at or after
+    ''' sample f0, read as BDftinput reads it; -1 when none is found within two rate spans.
+    ''' </summary>
+    Public Function x_clos(ByVal f0 As Single, ByVal CH As Short, ByVal GP As Short, ByVal rate As Single) As Single
+        Dim n, k, er, cnt As Short
+        Dim s() As Short
+        cnt = Int(rate * 2) + 2
+        ReDim s(cnt + 200)
+        Call RS_ByIN(RSAdrs(GP))
+        For k = 0 To cnt Step 200
+            er = 0
+            Do
+                RS_BCls(RSAdrs(GP))
+                stsL = RS_ByWrt(RSAdrs(GP), ":MEM:POIN CH" & CH & "," & Int(f0) + k & ";:MEM:BDAT? 200")
+                stsL = RS_tfrin(RSAdrs(GP), 403)
+                er = er + 1
+                If stsL >= 0 And er > 3 Then Return -1
+            Loop Until stsL < 0
+            For n = 0 To 199
+                If BiTyp(GP) = 3 Then
+                    s(k + n) = CInt(Bdt(n * 2 + 3) * 256 + Bdt(n * 2 + 4) - &H2000)
+                Else
+                    s(k + n) = CInt((Bdt(n * 2 + 3) And &H7) - (Bdt(n * 2 + 3) And &H8)) * &H100 + CInt(Bdt(n * 2 + 4))
+                End If
+            Next
+        Next
+        ' The crossing is interpolated between the last negative and the first non-negative sample.
+        For n = 1 To cnt
+            If s(n - 1) < 0 And s(n) >= 0 Then Return Int(f0) + n - 1 + s(n - 1) / (s(n - 1) - s(n))
+        Next
+        Return -1
+    End Function
+    ''' <summary>
+    ''' One acquisition: the other recorders are started on the external trigger, then recorder GP
+    ''' starts and stops; sts is 0 once it answers "1", -1 on timeout.
+    ''' </summary>
+    Public Sub star(ByVal GP As Short, ByRef sts As Short)
+        Dim a As Short, st As String = "", T0 As Single
+        For a = 0 To GpSc
+            If a <> GP Then stsL = RS_wrt(RSAdrs(a), ":STAR")
+        Next
+        If GpSc >= 1 Then Wait(2000)
+        RS_BCls(GP)
+        stsL = RS_wrt(RSAdrs(GP), ":STAR;:STOP;*OPC?")
+        T0 = DateAndTime.Timer
+        Do
+            st = RS_T_Red(GP)
+        Loop Until st = "1" Or Math.Abs(DateAndTime.Timer - T0) > 4
+        sts = If(st = "1", 0, -1)
+    End Sub
+    ''' <summary>
+    ''' Form03's phasor diagram at (x, y), as Form02's vectol2: Vb and Ib hold the real and imaginary
+    ''' parts of V and I of each phase at 2*phase and 2*phase+1, drawn rotated by r, the largest
+    ''' voltage length long and currents half as long.
+    ''' </summary>
+    Public Sub vectol(ByRef Vb() As Single, ByRef Ib() As Single, ByVal r As Single, ByVal k0 As Short, ByVal x As Short, ByVal y As Short, ByRef Q() As Short, ByVal length As Short)
+        Dim p As Short, ang, lg As Single
+        Dim m(1) As Single, t(3, 1) As Short
+        Dim col() As Short = {10, 11, 12, 13}
+        For p = 0 To 2 * k0 + 1
+            m(p Mod 2) = Math.Max(m(p Mod 2), Math.Sqrt(Vb(p) ^ 2 + Ib(p) ^ 2))
+        Next
+        For p = 0 To 2 * k0 + 1
+            ang = Math.Atan2(Ib(p), Vb(p)) + r
+            lg = Math.Sqrt(Vb(p) ^ 2 + Ib(p) ^ 2) / (m(p Mod 2) + 1.0E-20) * length / (1 + p Mod 2)
+            t(p, 0) = x + lg * Math.Cos(ang)
+            t(p, 1) = y + lg * Math.Sin(ang)
+            yajirusi(x, y, t(p, 0), t(p, 1), col(p), 0)
+        Next
+        ' The third phase: V3 joins the tips of V1 and V2, I3 = -(I1 + I2) dotted.
+        If (Q(2) = 2 Or Q(2) = 4) And k0 > 0 Then
+            Form03.F3_Lin(t(0, 0), 400 - t(0, 1), t(2, 0), 400 - t(2, 1), 0, 8, "")
+            yajirusi(x, y, 3 * x - t(1, 0) - t(3, 0), 3 * y - t(1, 1) - t(3, 1), 6, 2)
+        End If
+    End Sub
+    ''' <summary>The save of 三相3M: the record DatSave writes, with the three-phase RMS block always present.</summary>
+    Public Sub DatSave3M(ByRef acunt As Object)
+        DatSave(acunt, True)
+    End Sub
 End Module
