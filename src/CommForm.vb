@@ -360,7 +360,7 @@ L1:
     Private Sub SerialPort4_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort4.DataReceived
         ' This runs on the port's worker thread. Received text is appended only while this slot's
         ' input mode matches.
-        If SerialPort4.BytesToRead > 0 And Rs_inp_Mod(3) = 3 Then
+        If SerialPort4.BytesToRead > 0 And Rs_inp_Mod(3) = 0 Then
             RS_RedDT(3) = RS_RedDT(3) & SerialPort4.ReadExisting()
         End If
     End Sub

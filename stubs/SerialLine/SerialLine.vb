@@ -15,7 +15,7 @@ Imports HarmonyLib
 Public Module SerialLine
     Private ReadOnly ports As New List(Of SerialPort)
     Private ReadOnly thresholds As New ConditionalWeakTable(Of SerialPort, StrongBox(Of Integer))
-    Private WithEvents poll As Timer
+    Private patched As Boolean
     Private ReadOnly raise As MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing)
     Private ReadOnly chars As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {SerialData.Chars}, Nothing)
 
@@ -27,14 +27,17 @@ Public Module SerialLine
         AppDomain.CurrentDomain.ExecuteAssembly(args(0), args.Skip(1).ToArray())
     End Sub
 
-    ''' <summary>Puts the stand-ins in place and watches the serial ports of the open forms from now on.</summary>
+    ''' <summary>Puts the stand-ins in place and watches, on this thread, the serial ports of the open forms from now on.</summary>
     Public Sub Start()
+        Dim poll As New Timer With {.Interval = 10, .Enabled = True}
+        AddHandler poll.Tick, AddressOf Poll_Tick
+        If patched Then Exit Sub
+        patched = True
         Dim h As New Harmony("SerialLine")
         Dim port = GetType(SerialPort)
         h.Patch(port.Assembly.GetType("System.IO.Ports.SerialPortStream").GetMethod("SetSignal", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public), finalizer:=New HarmonyMethod(GetType(SerialLine).GetMethod(NameOf(NoModemLines))))
         h.Patch(port.GetProperty("ReceivedBytesThreshold").GetGetMethod(), prefix:=New HarmonyMethod(GetType(SerialLine).GetMethod(NameOf(GetThreshold))))
         h.Patch(port.GetProperty("ReceivedBytesThreshold").GetSetMethod(), prefix:=New HarmonyMethod(GetType(SerialLine).GetMethod(NameOf(SetThreshold))))
-        poll = New Timer With {.Interval = 10, .Enabled = True}
     End Sub
 
     Public Function NoModemLines(__exception As Exception) As Exception
@@ -51,7 +54,7 @@ Public Module SerialLine
         Return False
     End Function
 
-    Private Sub Poll_Tick(sender As Object, e As EventArgs) Handles poll.Tick
+    Private Sub Poll_Tick(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToArray()
             For Each fi In f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
                 Dim p = TryCast(fi.GetValue(f), SerialPort)
