@@ -2,10 +2,11 @@ Imports System.IO
 Imports System.Reflection
 
 ''' <summary>
-''' Recorder stand-ins on /dev/ttyUSB0, 1, ... (one per model, each measuring Waves), the
-''' serial-line stand-ins on this thread, and message boxes answered and kept in Messages.
+''' Recorder stand-ins on /dev/ttyUSB0, 1, ... (one per model, each measuring Waves; "" for a
+''' line on which nothing answers), the serial-line stand-ins on this thread, and message boxes
+''' answered and kept in Messages.
 ''' </summary>
-Public Class Rig
+Friend Class Rig
     Implements IDisposable
 
     Public Const Waves As String = "CH1=100,5:5/20 CH2=100@60,5:5/20 CH3=1@30,10:5/0.5 CH4=1@90,10:5/0.5"
@@ -19,12 +20,26 @@ Public Class Rig
         H88xxRS_Net.Module1.MaxCh = 0
         For i = 0 To models.Length - 1
             File.Delete(LogOf(i))
-            Dim si As New ProcessStartInfo("socat", $"pty,raw,echo=0,ignoreeof,link=/dev/ttyUSB{i} ""SYSTEM:exec mono {Path.Combine(Dir, "Recorder.exe")} {models(i)} {LogOf(i)} $WAVES""") With {.UseShellExecute = False}
+            Dim far = If(models(i) = "", "cat >/dev/null", $"mono {Path.Combine(Dir, "Recorder.exe")} {models(i)} {LogOf(i)} $WAVES")
+            Dim si As New ProcessStartInfo("socat", $"pty,raw,echo=0,ignoreeof,link=/dev/ttyUSB{i} ""SYSTEM:exec {far}""") With {.UseShellExecute = False}
             si.EnvironmentVariables("WAVES") = Waves
             procs.Add(Process.Start(si))
-            WaitFor(Function() File.Exists($"/dev/ttyUSB{i}"), 5)
+            Dim link = $"/dev/ttyUSB{i}"
+            WaitFor(Function() File.Exists(link), 5)
         Next
     End Sub
+
+    ''' <summary>CommForm as the program starts it, with a port of the rig picked in each of the first n slots.</summary>
+    Public Shared Function Connect(n As Integer) As H88xxRS_Net.CommForm
+        Dim f = H88xxRS_Net.My.MyProject.Forms.CommForm
+        f.Show()
+        Dim combos = {f.cmbPortName1, f.cmbPortName2, f.cmbPortName3, f.cmbPortName4}
+        For i = 0 To n - 1
+            f.Check1(i).Checked = True
+            combos(i).SelectedItem = $"/dev/ttyUSB{i}"
+        Next
+        Return f
+    End Function
 
     Public Shared Function LogOf(i As Integer) As String
         Return Path.Combine(Path.GetTempPath(), $"recorder{i}.log")
@@ -52,9 +67,12 @@ Public Class Rig
 
     Public Sub Dispose() Implements IDisposable.Dispose
         answer.Dispose()
-        For Each f In Application.OpenForms.Cast(Of Form).ToArray()
-            f.Dispose()
-        Next
+        ' Hidden forms are not among the open forms; disposing CommForm closes its ports.
+        With H88xxRS_Net.My.MyProject.Forms
+            For Each f As Form In {.CommForm, .Form01, .Form02, .Form03}
+                f.Dispose()
+            Next
+        End With
         For Each p In procs
             If Not p.HasExited Then p.Kill()
             p.WaitForExit()

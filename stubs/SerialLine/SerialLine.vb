@@ -62,7 +62,11 @@ Public Module SerialLine
             Next
         Next
         For Each p In ports
-            If p.IsOpen AndAlso p.BytesToRead >= p.ReceivedBytesThreshold Then raise.Invoke(p, {chars})
+            Try
+                If p.IsOpen AndAlso p.BytesToRead >= p.ReceivedBytesThreshold Then raise.Invoke(p, {chars})
+            Catch ex As IO.IOException
+                ' A line whose far end has gone raises nothing.
+            End Try
         Next
     End Sub
 End Module
