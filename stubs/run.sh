@@ -2,7 +2,7 @@
 # Starts the program on this machine, which has no recorder, no serial port and maybe no display:
 # one recorder stand-in (Recorder/) per model given (default 8808) on a pseudo-terminal linked as
 # /dev/ttyUSB0, /dev/ttyUSB1, ..., the serial-line stand-ins (SerialLine/) and, when
-# DISPLAY is unset, Xvfb. WAVES sets what every recorder measures (Recorder.vb says how).
+# DISPLAY is unset, Xvfb with a window manager. WAVES sets what every recorder measures (Recorder.vb says how).
 set -u
 here=$(cd "$(dirname "$0")" && pwd)
 out=bin/Debug/net48
@@ -19,6 +19,10 @@ if [ -z "${DISPLAY:-}" ]; then
   Xvfb :99 -screen 0 1024x768x24 >/dev/null 2>&1 &
   pids+=($!)
   export DISPLAY=:99
+  sleep 1
+  # Forms are activated through the window manager.
+  openbox >/dev/null 2>&1 &
+  pids+=($!)
 fi
 sleep 1
 MONO_IOMAP=all mono "$here/SerialLine/$out/SerialLine.exe" "$here/../src/$out/H88xxRS_Net.exe"

@@ -10,6 +10,10 @@ if [ -z "${DISPLAY:-}" ]; then
   trap 'kill $xvfb' EXIT
   export DISPLAY=:98
   sleep 1
+  # Forms are activated through the window manager.
+  openbox >/dev/null 2>&1 &
+  trap 'kill $xvfb $!' EXIT
+  sleep 1
 fi
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 rc=0
