@@ -12,6 +12,8 @@ Friend Class Rig
     Public Const Waves As String = "CH1=100,5:5/20 CH2=100@60,5:5/20 CH3=1@30,10:5/0.5 CH4=1@90,10:5/0.5"
     Public Shared ReadOnly Dir As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly Messages As New List(Of String)
+    ''' <summary>The file name a save-file dialog is answered with.</summary>
+    Public SaveAs As String
     Private ReadOnly procs As New List(Of Process)
     Private WithEvents answer As New Timer With {.Interval = 50, .Enabled = True}
 
@@ -41,6 +43,17 @@ Friend Class Rig
         Return f
     End Function
 
+    ''' <summary>Form01 as the program shows it once one recorder is found.</summary>
+    Public Shared Function Settings() As H88xxRS_Net.Form01
+        Connect(1).Command1.PerformClick()
+        Return H88xxRS_Net.My.MyProject.Forms.Form01
+    End Function
+
+    ''' <summary>The focus leaving a box, as when the user tabs on.</summary>
+    Public Shared Sub Leave(box As Control)
+        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
+    End Sub
+
     Public Shared Function LogOf(i As Integer) As String
         Return Path.Combine(Path.GetTempPath(), $"recorder{i}.log")
     End Function
@@ -61,6 +74,11 @@ Friend Class Rig
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
                 f.Close()
+            ElseIf f.GetType().Name = "DialogForm" Then
+                Dim dlg = f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
+                Dim field = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dlg)
+                DirectCast(field("fileNameComboBox"), ComboBox).Text = SaveAs
+                DirectCast(field("openSaveButton"), Button).PerformClick()
             End If
         Next
     End Sub
