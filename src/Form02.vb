@@ -51,9 +51,9 @@ Friend Class Form02
 				Next i
 				For i = 0 To GpSc
 					If BiTyp(i) = 0 Then
-						stsL = RS_wrt(RSAdrs(i), ":FUNM MEM;:CONF:TDIV " & CStr(Rs232cCont.T_Div) & "E-3;:CONFSHOT " & CStr(Rs232cCont.S_Div))
+						stsL = RS_wrt(RSAdrs(i), ":FUNM MEM;:CONF:TDIV " & CStr(Rs232cCont.T_Div) & "E-3;:CONF:SHOT " & CStr(Rs232cCont.S_Div))
 					Else
-						stsL = RS_wrt(RSAdrs(i), ":DISP:CHAN DISP;:FUNM MEM;:CONF:TDIV " & CStr(Rs232cCont.T_Div) & "E-3;:CONFSHOT " & CStr(Rs232cCont.S_Div))
+						stsL = RS_wrt(RSAdrs(i), ":DISP:CHAN DISP;:FUNM MEM;:CONF:TDIV " & CStr(Rs232cCont.T_Div) & "E-3;:CONF:SHOT " & CStr(Rs232cCont.S_Div))
 					End If
 					stsL = RS_wrt(RSAdrs(i), ":HEAD OFF")
 				Next i

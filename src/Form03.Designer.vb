@@ -27,6 +27,8 @@ Partial Class Form03
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Combo1 = New System.Windows.Forms.ComboBox()
+        Me.Combo2 = New System.Windows.Forms.ComboBox()
         Me.SuspendLayout()
         '
         'Picture1: Data_print draws on 640 x 400 pixels
@@ -73,9 +75,23 @@ Partial Class Form03
         Me.Timer1.Enabled = True
         Me.Timer1.Interval = 100
         '
+        'Combo1: what Data_print shows (pfdt), Combo2: the feeder shown (FedCh)
+        '
+        Me.Combo1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Combo1.Items.AddRange(New Object() {"棒グラフ", "高調波一覧", "電圧一覧", "電流一覧", "位相一覧", "波形", "高調波波形", "波形＋高調波波形", "ベクトル"})
+        Me.Combo1.Location = New System.Drawing.Point(8, 464)
+        Me.Combo1.Name = "Combo1"
+        Me.Combo1.Size = New System.Drawing.Size(180, 24)
+        Me.Combo2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Combo2.Location = New System.Drawing.Point(200, 464)
+        Me.Combo2.Name = "Combo2"
+        Me.Combo2.Size = New System.Drawing.Size(100, 24)
+        '
         'Form03
         '
         Me.ClientSize = New System.Drawing.Size(656, 500)
+        Me.Controls.Add(Me.Combo1)
+        Me.Controls.Add(Me.Combo2)
         Me.Controls.Add(Me.Grid01)
         Me.Controls.Add(Me.Grid02)
         Me.Controls.Add(Me.Picture1)
@@ -94,4 +110,6 @@ Partial Class Form03
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Combo1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Combo2 As System.Windows.Forms.ComboBox
 End Class

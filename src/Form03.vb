@@ -4,6 +4,21 @@ Public Class Form03
         ' Data_print lays its drawing out on 640 x 400 pixels.
         P1WS = Picture1.Width / 640
         P1HS = Picture1.Height / 400
+        Dim i As Short
+        For i = 0 To FidMax
+            Combo2.Items.Add("F-" & i + 1)
+        Next i
+        Combo1.SelectedIndex = 0
+        Combo2.SelectedIndex = 0
+    End Sub
+
+    Private Sub Combo1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Combo1.SelectedIndexChanged
+        ' Data_print: 0 bar charts, 2 to 5 tables, 6 to 8 waveforms, 9 phasors.
+        pfdt = {0, 2, 3, 4, 5, 6, 7, 8, 9}(Combo1.SelectedIndex)
+    End Sub
+
+    Private Sub Combo2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Combo2.SelectedIndexChanged
+        FedCh = Combo2.SelectedIndex
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick

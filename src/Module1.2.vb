@@ -296,11 +296,11 @@ Partial Module Module1
                     Form03.Grid02(5, i).Value = VB6.Format(Rt(FedCh, n), "##0ﾟ")
                 ElseIf (fqd = 3) Then
                     For x = 0 To 2
-                        Form03.Grid02(x + 1, i).Value = VB6.Format(VDt(n, hv), "####0.0V")
+                        Form03.Grid02(x + 1, i).Value = VB6.Format(VDt(n, x), "####0.0V")
                     Next
                 ElseIf (fqd = 4) Then
                     For x = 0 To 2
-                        Form03.Grid02(x + 1, i).Value = VB6.Format(IDt(FedCh, n, hv), "####0.0A")
+                        Form03.Grid02(x + 1, i).Value = VB6.Format(IDt(FedCh, n, x), "####0.0A")
                     Next
                 ElseIf (fqd = 5) Then
                     Form03.Grid02(1, i).Value = VB6.Format(vt(n), "####0.0V")
@@ -319,11 +319,11 @@ Partial Module Module1
                     Form03.Grid01(5, i).Value = VB6.Format(Rt(FedCh, n), "##0ﾟ")
                 ElseIf (fqd = 3) Then
                     For x = 0 To 2
-                        Form03.Grid01(x + 1, i).Value = VB6.Format(VDt(n, hv), "####0.0V")
+                        Form03.Grid01(x + 1, i).Value = VB6.Format(VDt(n, x), "####0.0V")
                     Next
                 ElseIf (fqd = 4) Then
                     For x = 0 To 2
-                        Form03.Grid01(x + 1, i).Value = VB6.Format(IDt(FedCh, n, hv), "####0.0A")
+                        Form03.Grid01(x + 1, i).Value = VB6.Format(IDt(FedCh, n, x), "####0.0A")
                     Next
 
                 ElseIf (fqd = 5) Then
@@ -346,11 +346,11 @@ Partial Module Module1
                 Form03.Grid02(5, i).Value = VB6.Format(rht(FedCh), "##0ﾟ")
             ElseIf (fqd = 3) Then
                 For x = 0 To 2
-                    Form03.Grid02(x + 1, i).Value = VB6.Format(VTotal(hv), "####0.0V")
+                    Form03.Grid02(x + 1, i).Value = VB6.Format(VTotal(x), "####0.0V")
                 Next
             ElseIf (fqd = 4) Then
                 For x = 0 To 2
-                    Form03.Grid02(x + 1, i).Value = VB6.Format(ITotal(FedCh, hv), "####0.0A")
+                    Form03.Grid02(x + 1, i).Value = VB6.Format(ITotal(FedCh, x), "####0.0A")
                 Next
             End If
         Else
@@ -375,11 +375,11 @@ Partial Module Module1
                 Form03.Grid01(5, i).Value = ""
             ElseIf (fqd = 3) Then
                 For x = 0 To 2
-                    Form03.Grid01(x + 1, i).Value = VB6.Format(Vrms(hv), "####0.0V")
+                    Form03.Grid01(x + 1, i).Value = VB6.Format(Vrms(x), "####0.0V")
                 Next
             ElseIf (fqd = 4) Then
                 For x = 0 To 2
-                    Form03.Grid01(x + 1, i).Value = VB6.Format(Irms(FedCh, hv), "####0.0A")
+                    Form03.Grid01(x + 1, i).Value = VB6.Format(Irms(FedCh, x), "####0.0A")
                 Next
             End If
         Else
@@ -401,11 +401,11 @@ Partial Module Module1
                 For x = 0 To 2
                     ' In VB, True is -1, so the factor is 0 when the RMS is below the fundamental
                     ' and 1 otherwise. This keeps a negative value out of Sqrt.
-                    Form03.Grid02(x + 1, i).Value = VB6.Format(Math.Sqrt((Vrms(hv) ^ 2 - VDt(1, hv) ^ 2) * ((Vrms(hv) - VDt(1, hv) < 0) + 1)), "####0.0V")
+                    Form03.Grid02(x + 1, i).Value = VB6.Format(Math.Sqrt((Vrms(x) ^ 2 - VDt(1, x) ^ 2) * ((Vrms(x) - VDt(1, x) < 0) + 1)), "####0.0V")
                 Next
             ElseIf (fqd = 4) Then
                 For x = 0 To 2
-                    Form03.Grid02(x + 1, i).Value = VB6.Format(Math.Sqrt((Irms(FedCh, hv) ^ 2 - IDt(FedCh, 1, hv) ^ 2) * ((Irms(FedCh, hv) - IDt(FedCh, 1, hv) < 0) + 1)), "####0.0A")
+                    Form03.Grid02(x + 1, i).Value = VB6.Format(Math.Sqrt((Irms(FedCh, x) ^ 2 - IDt(FedCh, 1, x) ^ 2) * ((Irms(FedCh, x) - IDt(FedCh, 1, x) < 0) + 1)), "####0.0A")
                 Next
             End If
         Else

@@ -26,7 +26,7 @@ Partial Module Module1
         Dim DCV As Single, DCW As Single, ZO As Single
         Dim GAV As Single, GAW As Single
         Dim A0r As Single, A0 As Single
-        Dim Ka As Single, K0 As Single, K1 As Single
+        Dim Ka As Single, Kc As Single, K1 As Single
         Dim InT As Single
         Dim Spwr As Single
         Dim FNm As String
@@ -329,21 +329,21 @@ Skip:
 
                     Ka = V1r(n) * k
 
-                    K0 = Cos(Ka)
+                    Kc = Cos(Ka)
                     K1 = Sin(Ka)
-                    DCW = DCW + K0 * AV(n, k) + K1 * bV(n, k)
-                    ZO = ZO + K0 * bV(n, k) - K1 * AV(n, k)
+                    DCW = DCW + Kc * AV(n, k) + K1 * bV(n, k)
+                    ZO = ZO + Kc * bV(n, k) - K1 * AV(n, k)
                 Next
 
                 For n = 0 To k0
                     Ka = V1r(n) * k
-                    K0 = Cos(Ka)
+                    Kc = Cos(Ka)
                     K1 = Sin(Ka)
                     For m = 0 To FidMax
                         AIr(m) = AIr(m) + AV(n, k) * aI(m, n, k) + bV(n, k) * bI(m, n, k)
                         Pwr0(m) = Pwr0(m) + AV(n, k) * bI(m, n, k) - bV(n, k) * aI(m, n, k)
-                        Pwrx(m) = Pwrx(m) + K0 * aI(m, n, k) + K1 * bI(m, n, k)
-                        ACV(m) = ACV(m) + K0 * bI(m, n, k) - K1 * aI(m, n, k)
+                        Pwrx(m) = Pwrx(m) + Kc * aI(m, n, k) + K1 * bI(m, n, k)
+                        ACV(m) = ACV(m) + Kc * bI(m, n, k) - K1 * aI(m, n, k)
                     Next
                 Next
                 ' The harmonic magnitude is averaged over the k2 + 1 voltage phases; VT and vt are
@@ -467,8 +467,10 @@ Skip:
                 VTotal(iC) = Sqrt(VTotal(iC))
                 For m = 0 To FidMax
                     ITotal(m, iC) = Sqrt(ITotal(m, iC))
-                    Iht(m) = Sqrt(Iht(m))
                 Next
+            Next
+            For m = 0 To FidMax
+                Iht(m) = Sqrt(Iht(m))
             Next
             VHt = Sqrt(VHt)
 
@@ -501,7 +503,7 @@ Skip:
                     DatSave(PrDat)
                 End If
             End If
-            If ic > 0 And ICDat <= Now Then
+            If Module1.ic > 0 And ICDat <= Now Then
 
                 ICout()
 
