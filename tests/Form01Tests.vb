@@ -103,6 +103,14 @@ Public Class Form01Tests
     End Sub
 
     <Fact>
+    Public Sub TheEndButtonEndsTheProgram()
+        Using New Rig("8808")
+            Assert.Equal(0, Rig.Measure("quit"))
+            Assert.Contains(":FUNM MEM", IO.File.ReadAllLines(Rig.LogOf(0)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ANamedFileLetsTheMeasurementStart()
         Using rig As New Rig("8808")
             Dim f = Rig.Settings()

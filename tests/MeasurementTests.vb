@@ -1,32 +1,44 @@
 Imports System.IO
 
 Public Class MeasurementTests
-    ''' <summary>Runs Child in a process of its own against the rig; returns its exit code.</summary>
-    Private Shared Function Measure(ParamArray args() As String) As Integer
-        Dim si As New ProcessStartInfo("mono", Path.Combine(Rig.Dir, "H88xxRSNet.Tests.exe") & " " & String.Join(" ", args)) With {.UseShellExecute = False}
-        Using p = Process.Start(si)
-            If Not p.WaitForExit(180000) Then p.Kill()
-            Return p.ExitCode
-        End Using
+    Private Shared Function Output(name As String) As String
+        Dim out = Path.Combine(Path.GetTempPath(), name)
+        File.Delete(out)
+        Return out
     End Function
 
     <Fact>
-    Public Sub AOneMinuteMeasurementSavesPrintsAndEnds()
+    Public Sub AMeasurementSavesPrintsSavesTheRecorderMemoryAndEnds()
         Using New Rig("8808")
-            Dim out = Path.Combine(Path.GetTempPath(), "measure.dat")
-            File.Delete(out)
-            Assert.Equal(0, Measure(out, "0", "print", "card"))
+            Dim out = Output("measure.dat")
+            Dim waves = Directory.GetFiles(Path.GetTempPath(), "*Wev.Sdat")
+            Assert.Equal(0, Rig.Measure(out, "0", "print", "card", "wave"))
             Using r As New BinaryReader(File.OpenRead(out))
                 Assert.Equal(CSng(Format(Now, "yyMMdd")), r.ReadSingle())
                 r.ReadInt16()
                 Dim vt = Enumerable.Range(1, 256).Select(Function(k) r.ReadSingle()).ToArray()
-                Assert.InRange(vt(0), 98, 102)
-                Assert.InRange(vt(4), 4.5, 5.5)
-                Assert.InRange(vt(2), 0, 0.5)
+                Assert.Equal(100.0, vt(0), 0)
+                Assert.Equal(5.0, vt(4), 1)
+                Assert.Equal(0.0, vt(2), 1)
             End Using
             Dim log = File.ReadAllLines(Rig.LogOf(0))
             Assert.Contains(":PRIN", log)
             Assert.Contains(log, Function(l) l.StartsWith(":FDISK:SAVE '") And l.EndsWith(".MEM',Bin,ALL"))
+            Assert.NotEmpty(Directory.GetFiles(Path.GetTempPath(), "*Wev.Sdat").Except(waves))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ThreePhaseThreeMeterSavesItsRmsBlock()
+        Using New Rig("8808")
+            Dim out = Output("measure3m.dat")
+            Assert.Equal(0, Rig.Measure(out, "4"))
+            Dim d = File.ReadAllBytes(out)
+            ' One record: date, time, 256 voltages, 256 currents and angles, 25 voltage angles, 3 + 3 RMS values.
+            Assert.Equal(6 + 256 * 4 + 256 * 6 + 25 * 2 + 6 * 4, d.Length)
+            Dim irms = Enumerable.Range(0, 3).Select(Function(i) Math.Round(BitConverter.ToSingle(d, d.Length - 12 + 4 * i), 1))
+            Assert.Equal({10.0, 17.3, 10.0}, irms)
+            Assert.DoesNotContain(File.ReadAllLines(Rig.LogOf(0)), Function(l) l.StartsWith(":FDISK:SAVE"))
         End Using
     End Sub
 End Class

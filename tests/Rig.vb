@@ -54,6 +54,15 @@ Friend Class Rig
         GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Runs Child in a process of its own against the rig; returns its exit code.</summary>
+    Public Shared Function Measure(ParamArray args() As String) As Integer
+        Dim si As New ProcessStartInfo("mono", Path.Combine(Dir, "H88xxRSNet.Tests.exe") & " " & String.Join(" ", args)) With {.UseShellExecute = False}
+        Using p = Process.Start(si)
+            If Not p.WaitForExit(180000) Then p.Kill()
+            Return p.ExitCode
+        End Using
+    End Function
+
     Public Shared Function LogOf(i As Integer) As String
         Return Path.Combine(Path.GetTempPath(), $"recorder{i}.log")
     End Function

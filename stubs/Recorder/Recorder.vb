@@ -40,7 +40,12 @@ Module Recorder
         Dim input = Console.OpenStandardInput()
         Dim line As New Text.StringBuilder
         Do
-            Dim b = input.ReadByte()
+            Dim b As Integer
+            Try
+                b = input.ReadByte()
+            Catch ex As IOException
+                b = -1
+            End Try
             If b < 0 Then Exit Do
             If b = 10 Then
                 Dim cmd = line.ToString().TrimEnd(vbCr)
@@ -56,9 +61,17 @@ Module Recorder
     End Sub
 
     Private Sub Reply(answer As String)
-        Dim bytes = Text.Encoding.ASCII.GetBytes(answer & vbCrLf)
-        output.Write(bytes, 0, bytes.Length)
-        output.Flush()
+        Send(Text.Encoding.ASCII.GetBytes(answer & vbCrLf))
+    End Sub
+
+    ''' <summary>Writes to the line; once the far end has gone the stand-in ends.</summary>
+    Private Sub Send(bytes() As Byte)
+        Try
+            output.Write(bytes, 0, bytes.Length)
+            output.Flush()
+        Catch ex As IOException
+            End
+        End Try
     End Sub
 
     Private Function Channel(arg As String) As Integer
@@ -118,7 +131,6 @@ Module Recorder
             End If
         Next
         point += n
-        output.Write(buf, 0, buf.Length)
-        output.Flush()
+        Send(buf)
     End Sub
 End Module
