@@ -25,7 +25,8 @@ if [ -z "${DISPLAY:-}" ]; then
   pids+=($!)
 fi
 sleep 1
-MONO_IOMAP=all mono "$here/SerialLine/$out/SerialLine.exe" "$here/../src/$out/H88xxRS_Net.exe"
+# The program is written for a Japanese system, whose dates it reads and writes.
+LANG=ja_JP.UTF-8 MONO_IOMAP=all mono "$here/SerialLine/$out/SerialLine.exe" "$here/../src/$out/H88xxRS_Net.exe"
 rc=$?
 kill "${pids[@]}" 2>/dev/null
 exit $rc
