@@ -6,7 +6,7 @@
 set -u
 here=$(cd "$(dirname "$0")" && pwd)
 out=bin/Debug/net48
-: "${WAVES:=CH1=100,5:5/20 CH2=100@60,5:5/20 CH3=1@30,10:5/0.5 CH4=1@90,10:5/0.5}"
+: "${WAVES:=CH1=100,5:5/20 CH2=100@60,5:5/20 CH3=1@30,5:10/0.5 CH4=1@90,5:10/0.5}"
 export WAVES
 pids=()
 i=0

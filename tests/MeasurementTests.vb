@@ -36,8 +36,11 @@ Public Class MeasurementTests
             Dim d = File.ReadAllBytes(out)
             ' One record: date, time, 256 voltages, 256 currents and angles, 25 voltage angles, 3 + 3 RMS values.
             Assert.Equal(6 + 256 * 4 + 256 * 6 + 25 * 2 + 6 * 4, d.Length)
-            Dim irms = Enumerable.Range(0, 3).Select(Function(i) Math.Round(BitConverter.ToSingle(d, d.Length - 12 + 4 * i), 1))
-            Assert.Equal({10.0, 17.3, 10.0}, irms)
+            ' Feeder 1's currents in the order 0, 2, 1: 10 A and their sum, each with 10 % of fifth harmonic.
+            Dim irms = Enumerable.Range(0, 3).Select(Function(i) BitConverter.ToSingle(d, d.Length - 12 + 4 * i)).ToArray()
+            Assert.Equal(10 * Math.Sqrt(1.01), irms(0), 0.02)
+            Assert.Equal(17.32 * Math.Sqrt(1.01), irms(1), 0.02)
+            Assert.Equal(10 * Math.Sqrt(1.01), irms(2), 0.02)
             Assert.DoesNotContain(File.ReadAllLines(Rig.LogOf(0)), Function(l) l.StartsWith(":FDISK:SAVE"))
         End Using
     End Sub

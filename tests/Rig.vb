@@ -9,7 +9,7 @@ Imports System.Reflection
 Friend Class Rig
     Implements IDisposable
 
-    Public Const Waves As String = "CH1=100,5:5/20 CH2=90@60,5:5/20 CH3=1@30,10:5/0.5 CH4=1@90,10:5/0.5"
+    Public Const Waves As String = "CH1=100,5:5/20 CH2=90@60,5:5/20 CH3=1@30,5:10/0.5 CH4=1@90,5:10/0.5"
     Public Shared ReadOnly Dir As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>The file name a save-file dialog is answered with.</summary>
