@@ -306,13 +306,13 @@ Friend Class Form02
 			Next k
 			If BiTyp(GPIBCH(icolor)) = 3 Then
 				mx = 640
-			ElseIf BiTyp(GPIBCH(icolor)) <> 1 Then
+			ElseIf BiTyp(GPIBCH(icolor)) = 1 Then
 				mx = 80
 			Else
 				mx = 160
 			End If
 			' RMS of the samples times the range, divided by a scale that depends on recorder
-			' type: 640 for type 3, 160 for type 1, 80 otherwise.
+			' type, as Main_loop divides them: 640 for type 3, 80 for type 1, 160 otherwise.
 			vr(icolor) = (Math.Sqrt(mr / P) * Vl(icolor)) / mx
 			Vx(icolor) = 0 : Vy(icolor) = 0
 		Next icolor

@@ -24,6 +24,9 @@ Public Class WiringTests
             Dim w = H88xxRS_Net.My.MyProject.Forms.Form02
             Assert.True(Checked(w))
             Assert.Equal("基本波周波数 50.00Hz", w.Label4.Text)
+            ' PT 60 times 100 V with 5 % of fifth harmonic; 1 V on the 0.1 Ω shunt with 10 %.
+            Assert.Equal(6007.5, Val(Mid(w.Label2.Text, InStr(w.Label2.Text, "Vr-s=") + 5)), 3.0)
+            Assert.Equal(10.05, Val(Mid(w.Label2.Text, InStr(w.Label2.Text, "I1r=") + 4)), 0.1)
             Assert.True(w.Picture1.Visible)
             Assert.Contains(":TRIG:MODE SING;:TRIG:PRET 5;*OPC?", File.ReadAllLines(Rig.LogOf(0)))
             w._Command1_0.PerformClick()
