@@ -222,8 +222,8 @@ Partial Module Module1
             For k As Short = 0 To k2
 
                 e = k
-                ' e \ 3 * 2 uses integer division, so voltages 0 to 2 read the range type of pair
-                ' 0 and each feeder's currents read pair (NF + 1) * 2.
+                ' Voltages 0 to 2 read the range type of pair 0; each feeder's currents read pair
+                ' (NF + 1) * 2, which is (e \ 3) * 2, as * binds before \.
                 If BiTyp(GPIBCH(e \ 3 * 2)) = 3 Then
                     keta = 640
                 ElseIf BiTyp(GPIBCH(e \ 3 * 2)) = 1 Then
@@ -251,9 +251,9 @@ Partial Module Module1
                 For NF As Short = 0 To FidMax
                     e = NF * 3 + k + 3
 
-                    If BiTyp(GPIBCH(e \ 3 * 2)) = 3 Then
+                    If BiTyp(GPIBCH((e \ 3) * 2)) = 3 Then
                         keta = 640
-                    ElseIf BiTyp(GPIBCH(e \ 3 * 2)) = 1 Then
+                    ElseIf BiTyp(GPIBCH((e \ 3) * 2)) = 1 Then
                         keta = 80
                     Else
                         keta = 160
@@ -304,7 +304,7 @@ Partial Module Module1
                     For l As Short = 0 To P - 1
                         Irms(NF, k) += Dat(NF * 3 + k + 3, l) ^ 2
                     Next
-                    Irms(NF, k) = Sqrt(Irms(NF, k) / P) * Vl(2) / keta * CT(NF) / Ir(NF)
+                    Irms(NF, k) = Sqrt(Irms(NF, k) / P) * Vl((NF + 1) * 2) / keta * CT(NF) / Ir(NF)
                 Next
             Next
             ' JIS-C-1102 準拠

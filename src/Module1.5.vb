@@ -230,9 +230,9 @@ Skip:
                     ' Rows 0 to 2 hold voltage; current group m, phase n is row m * 3 + n + 3.
                     e = m * 3 + n + 3   '相０
 
-                    If BiTyp(GPIBCH(e \ 3 * 2)) = 3 Then
+                    If BiTyp(GPIBCH((e \ 3) * 2)) = 3 Then
                         IMul = 640
-                    ElseIf BiTyp(GPIBCH(e \ 3 * 2)) = 1 Then
+                    ElseIf BiTyp(GPIBCH((e \ 3) * 2)) = 1 Then
                         IMul = 80
                     Else
                         IMul = 160
@@ -287,7 +287,7 @@ Skip:
                     For k = 0 To P - 1
                         Irms(m, n) = Irms(m, n) + Dat(m * 3 + n + 3, k) ^ 2 '実効値演算
                     Next
-                    Irms(m, n) = Sqrt(Irms(m, n) / P) * Vl(2) / IMul * CT(m) / Ir(m) '実効値
+                    Irms(m, n) = Sqrt(Irms(m, n) / P) * Vl((m + 1) * 2) / IMul * CT(m) / Ir(m) '実効値
                 Next 'm
 
             Next 'n

@@ -1,14 +1,16 @@
 ''' <summary>
 ''' Runs a measurement from start to end in a process of its own, since the program ends it with
-''' End: Child.exe OUTPUT MODE [print] [card] [wave] against the recorder on /dev/ttyUSB0, with a
-''' PT of 1, the period of the screen's defaults (this minute) and MODE the 測定種別 index;
+''' End: Child.exe OUTPUT MODE [print] [card] [wave] [two] against the recorder on /dev/ttyUSB0 (two:
+''' and the one on /dev/ttyUSB1, with two feeders), with a PT of 1, the period of the screen's
+''' defaults (this minute) and MODE the 測定種別 index;
 ''' Child.exe quit presses 終了 on the settings screen instead.
 ''' </summary>
 Public Module Child
     Sub Main(args() As String)
         Dim rig As New Rig() With {.SaveAs = args(0)}
-        Dim f = Rig.Settings()
+        Dim f = Rig.Settings(If(args.Contains("two"), 2, 1))
         If args(0) = "quit" Then f.Command5.PerformClick()
+        If args.Contains("two") Then f.Combo1.SelectedIndex = 1
         f.Text2(0).Text = "1"
         f.Option2(CShort(args(1))).Checked = True
         If args.Contains("print") Then f.Option11(0).Checked = True

@@ -44,4 +44,27 @@ Public Class MeasurementTests
             Assert.DoesNotContain(File.ReadAllLines(Rig.LogOf(0)), Function(l) l.StartsWith(":FDISK:SAVE"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub FeederTwoOnAnMR8880ReadsItsOwnCurrents()
+        ' Feeder 2 takes the MR8880's CH1 and CH2 (100 V, and 90 V at 60 degrees) at 10 A a volt, as feeder 1.
+        ' Main_loop (単相2線) saves CH1's fundamental; Main_Loop3M (三相3M) the mean of both and their sum.
+        Dim i1 = 1000, i2 = 900, i3 = Math.Sqrt(1000 ^ 2 + 900 ^ 2 + 1000 * 900)
+        For Each m In {"0", "4"}
+            Using New Rig("8808", "MR8880")
+                Dim out = Output("measure2f.dat")
+                Assert.Equal(0, Rig.Measure(out, m, "two"))
+                Dim d = File.ReadAllBytes(out)
+                ' Date, time, 256 voltages, then each feeder's 256 currents and 256 angles.
+                Assert.Equal(If(m = "0", i1, (i1 + i2 + i3) / 3), BitConverter.ToSingle(d, 6 + 256 * 4 + 256 * 6), 1.0)
+                If m = "4" Then
+                    ' The RMS block ends with feeder 2's currents in the order 0, 2, 1, each with 5 % of fifth harmonic.
+                    Dim irms = Enumerable.Range(0, 3).Select(Function(i) BitConverter.ToSingle(d, d.Length - 12 + 4 * i)).ToArray()
+                    Assert.Equal(i1 * Math.Sqrt(1.0025), irms(0), 1.0)
+                    Assert.Equal(i3 * Math.Sqrt(1.0025), irms(1), 1.0)
+                    Assert.Equal(i2 * Math.Sqrt(1.0025), irms(2), 1.0)
+                End If
+            End Using
+        Next
+    End Sub
 End Class

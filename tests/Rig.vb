@@ -43,9 +43,9 @@ Friend Class Rig
         Return f
     End Function
 
-    ''' <summary>Form01 as the program shows it once one recorder is found.</summary>
-    Public Shared Function Settings() As H88xxRS_Net.Form01
-        Connect(1).Command1.PerformClick()
+    ''' <summary>Form01 as the program shows it once the recorders of the first n slots are found.</summary>
+    Public Shared Function Settings(Optional n As Integer = 1) As H88xxRS_Net.Form01
+        Connect(n).Command1.PerformClick()
         Return H88xxRS_Net.My.MyProject.Forms.Form01
     End Function
 
