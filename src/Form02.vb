@@ -408,7 +408,7 @@ Friend Class Form02
 op1:
 		Dim beki As Short
 		Dim dsw01 As Short
-		For u = 0 To 2 * FidMax + 3 Step 2 - k0
+		For u = 0 To 2 * FidMax + 3 Step 2
 			If BiTyp(GPIBCH(u)) = 3 Then
 				beki = 2
 			Else

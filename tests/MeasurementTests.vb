@@ -67,4 +67,15 @@ Public Class MeasurementTests
             End Using
         Next
     End Sub
+
+    <Fact>
+    Public Sub TheWiringCheckRangesEachCurrentPairTogether()
+        ' 三相2M: feeder 1's 5 A currents at 30 and 90 degrees give a third of 8.66 A; it saves their mean.
+        ' Feeder 2's 900 and 1000 A on the MR8880 are over the limit at the wiring check.
+        Using New Rig(Rig.Waves.Replace("CH3=1", "CH3=0.5").Replace("CH4=1", "CH4=0.5"), {"8808", "MR8880"})
+            Dim out = Output("measure2m.dat")
+            Assert.Equal(0, Rig.Measure(out, "2", "two"))
+            Assert.Equal((5 + 5 + 8.66) / 3, BitConverter.ToSingle(File.ReadAllBytes(out), 6 + 256 * 4), 0.05)
+        End Using
+    End Sub
 End Class

@@ -18,13 +18,18 @@ Friend Class Rig
     Private WithEvents answer As New Timer With {.Interval = 50, .Enabled = True}
 
     Public Sub New(ParamArray models() As String)
+        Me.New(Waves, models)
+    End Sub
+
+    ''' <summary>The rig with every recorder measuring waves instead.</summary>
+    Public Sub New(waves As String, models() As String)
         SerialLine.SerialLine.Start()
         H88xxRS_Net.Module1.MaxCh = 0
         For i = 0 To models.Length - 1
             File.Delete(LogOf(i))
             Dim far = If(models(i) = "", "cat >/dev/null", $"mono {Path.Combine(Dir, "Recorder.exe")} {models(i)} {LogOf(i)} $WAVES")
             Dim si As New ProcessStartInfo("socat", $"pty,raw,echo=0,ignoreeof,link=/dev/ttyUSB{i} ""SYSTEM:exec {far}""") With {.UseShellExecute = False}
-            si.EnvironmentVariables("WAVES") = Waves
+            si.EnvironmentVariables("WAVES") = waves
             procs.Add(Process.Start(si))
             Dim link = $"/dev/ttyUSB{i}"
             WaitFor(Function() File.Exists(link), 5)
