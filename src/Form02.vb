@@ -265,13 +265,13 @@ Friend Class Form02
 			If BiTyp(a) = 0 Then
 				' Sample indices for the frequency search use 80 samples per division on type 0
 				' recorders and 100 otherwise. For type 0 with S_Div 50 and T_Div 1: Tx_I = 30,
-				' Tx_F = 1630, Rg = 80000.
+				' Tx_F = 1494, Rg = 80000.
 				Tx_I = Rs232cCont.S_Div * 80 / 100 * 2 - 50
-				Tx_F = (Rs232cCont.S_Div * 80) / 100 * 2 + 20 / Rs232cCont.T_Div * 80 - 50
+				Tx_F = (Rs232cCont.S_Div * 80) / 100 * 2 + 18.3 / Rs232cCont.T_Div * 80 - 50
 				Rg = 1 / Rs232cCont.T_Div * 1000 * 80
 			Else
 				Tx_I = Rs232cCont.S_Div * 100 / 100 * 2 - 50
-				Tx_F = (Rs232cCont.S_Div * 100) / 100 * 2 + 20 / Rs232cCont.T_Div * 100 - 50
+				Tx_F = (Rs232cCont.S_Div * 100) / 100 * 2 + 18.3 / Rs232cCont.T_Div * 100 - 50
 				Rg = 1 / Rs232cCont.T_Div * 1000 * 100
 			End If
 			If Tx_I < 0 Then
