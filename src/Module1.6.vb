@@ -41,9 +41,9 @@ Partial Module Module1
     End Sub
     Sub RngUp(ByRef V As Short, ByRef Vl() As Single, ByRef CH() As Short, ByRef k0 As Short, ByRef ymg() As Single, ByRef GP As Object)   'レンジアップ
         Form03.Label2.Text = "測定レンジ調整中" : Application.DoEvents()
-        ' Str puts a space before positive numbers, so character 2 is the first digit. 2 steps to
-        ' 5, others double (1 to 2, 5 to 10).
-        If Mid(Str(Vl(V)), 2, 1) = "2" Then
+        ' A value whose text contains 2 steps up by 2.5 (2 to 5, 0.2 to 0.5); any other doubles
+        ' (1 to 2, 5 to 10), keeping the 1-2-5 sequence.
+        If InStr(Str(Vl(V)), "2") > 0 Then
             Vl(V) = Vl(V) * 2.5
         Else
             Vl(V) = Vl(V) * 2
