@@ -41,6 +41,30 @@ Public Class WiringTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheWiringCheckSpansOneCycleAt60Hz()
+        Using rig As New Rig(Rig.Waves & " HZ=60", {"8808"})
+            Ready(rig).Command4.PerformClick()
+            Dim w = H88xxRS_Net.My.MyProject.Forms.Form02
+            Assert.True(Checked(w))
+            Assert.Equal("基本波周波数 60.00Hz", w.Label4.Text)
+            FileClose(2)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RangingUpFromTwoTenthsGoesToHalfAVolt()
+        Using rig As New Rig(Rig.Waves.Replace("1@30,5:10/0.5", "2@30,5:10/0.2").Replace("1@90,5:10/0.5", "2@90,5:10/0.2"), {"8808"})
+            Ready(rig).Command4.PerformClick()
+            Assert.True(Checked(H88xxRS_Net.My.MyProject.Forms.Form02))
+            Dim log = Function() File.ReadAllText(Rig.LogOf(0))
+            Assert.True(Rig.WaitFor(Function() log().Contains(":UNIT:RANG CH3,"), 10))
+            Assert.Contains(":UNIT:RANG CH3,0.5", log())
+            Assert.DoesNotContain(",0.4", log())
+            FileClose(2)
+        End Using
+    End Sub
+
     Private Class StopLoop
         Inherits Exception
     End Class
