@@ -97,11 +97,11 @@ Partial Module Module1
                     ' Modes 1 and 2 differ only in the span constant. Fld marks the frequency
                     ' shown as fixed rather than measured.
                     Sync0 = XLoS - 50
-                    Sync1 = S_Div * 80 / 100 * 2 + 20 / T_Div * 80
+                    Sync1 = Sync0 + L3 / 50
                     Fld = "固定"
                 ElseIf X_ClosMod = 2 Then
                     Sync0 = XLoS - 50
-                    Sync1 = S_Div * 80 / 100 * 2 + 16.666666666666668 / T_Div * 80
+                    Sync1 = Sync0 + L3 / 60
                     Fld = "固定"
                 End If
 

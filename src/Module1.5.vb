@@ -84,11 +84,11 @@ Partial Module Module1
                     End If
                 ElseIf X_ClosMod = 1 Then
                     C0 = CL400 - 50
-                    Cm = S_Div * 80 / 100 * 2 + 20 / T_Div * 80
+                    Cm = C0 + Cyc / 50
                     CO = "固定"
                 ElseIf X_ClosMod = 2 Then
                     C0 = CL400 - 50
-                    Cm = S_Div * 80 / 100 * 2 + 50 / 3 / T_Div * 80
+                    Cm = C0 + Cyc / 60
                     CO = "固定"
                 End If
                 ' Cm = C0 would divide by zero in the frequency below; after six such failures
