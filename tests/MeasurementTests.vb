@@ -69,6 +69,22 @@ Public Class MeasurementTests
     End Sub
 
     <Fact>
+    Public Sub AFixedFrequencyTakesOnePeriodOfIt()
+        ' An 8841 (100 samples a division) at 60 Hz with 60Hz固定: 100 V line voltages, balanced, with
+        ' 5 % of fifth harmonic. Main_loop (単相2線) saves CH1's; Main_Loop3M (三相3M) the phase voltage.
+        For Each m In {"0", "4"}
+            Using New Rig(Rig.Waves.Replace("CH2=90", "CH2=100") & " HZ=60", {"8841"})
+                Dim out = Output("measurefixed.dat")
+                Assert.Equal(0, Rig.Measure(out, m, "60Hz"))
+                Dim d = File.ReadAllBytes(out)
+                Dim v = If(m = "0", 100, 100 / Math.Sqrt(3))
+                Assert.Equal(v, BitConverter.ToSingle(d, 6), 0.1)
+                Assert.Equal(v / 20, BitConverter.ToSingle(d, 6 + 4 * 4), 0.05)
+            End Using
+        Next
+    End Sub
+
+    <Fact>
     Public Sub TheWiringCheckRangesEachCurrentPairTogether()
         ' 三相2M: feeder 1's 5 A currents at 30 and 90 degrees give a third of 8.66 A; it saves their mean.
         ' Feeder 2's 900 and 1000 A on the MR8880 are over the limit at the wiring check.
