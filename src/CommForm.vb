@@ -311,7 +311,8 @@ L1:
     End Sub
 
     Private Sub Text3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text3.TextChanged
-        Timer1.Interval = Val(Text3.Text)
+        ' A Timer takes no interval below 1 ms, so an empty or non-numeric box keeps the last one.
+        If Val(Text3.Text) > 0 Then Timer1.Interval = Val(Text3.Text)
     End Sub
 
 

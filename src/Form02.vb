@@ -134,9 +134,9 @@ Friend Class Form02
 		ElseIf Q(2) = 4 Then
 			k0 = 1
 		End If
-		ReDim Vx(15)
-		ReDim Vy(15)
-		ReDim vr(15)
+		ReDim Vx(19)
+		ReDim Vy(19)
+		ReDim vr(19)
 		For i = 0 To GpSc
 			If BiTyp(i) = 0 Or BiTyp(i) = 3 Then
 				stsL = RS_wrt(RSAdrs(i), ":CONF:TDIV " & CStr(Rs232cCont.T_Div) & "E-3;:CONF:FORM DUAL")
@@ -160,6 +160,7 @@ Friend Class Form02
 				stsL = RS_wrt(GPIBCH(k), ":DISP:DRAW CH" & CStr(CH(k)) & VpTxt)
 				stsL = RS_wrt(GPIBCH(k), ":DISP:GRAPH CH" & CStr(CH(k)) & "," & CStr(CH(k) \ 3 + 1))
 				stsL = RS_wrt(GPIBCH(k), ":TRIG:KIND CH" & CStr(CH(k)) & ",OFF;*OPC?")
+				T0 = VB.DateAndTime.Timer
 				Do
 					st = RS_T_Red(GPIBCH(k))
 				Loop Until st = "1" Or Math.Abs(VB.DateAndTime.Timer - T0) > 5
@@ -448,9 +449,9 @@ op1:
 
 		Exit Sub
 ErrFrm02_Activated:
-		' Error 9 is subscript out of range: br is re-dimensioned to P and the failing statement
-		' is retried. Any other error is shown and the next statement runs.
-		If Err.Number = "9" Then
+		' Error 9 is subscript out of range: while br is shorter than P it is re-dimensioned to P and
+		' the failing statement is retried. Any other error is shown and the next statement runs.
+		If Err.Number = "9" And UBound(br) < P Then
 			ReDim Preserve br(P)
 			Resume
 		End If
@@ -467,7 +468,7 @@ ErrFrm02_Activated:
 		Me.Height = VB6.TwipsToPixelsY((1500))
 	End Sub
 	Private Sub vectol2(ByRef abec() As Single, ByRef bbec() As Single, ByRef becr As Single, ByRef k0 As Single, ByRef x0 As Short, ByRef y0 As Short, ByRef Q() As Short, ByRef vbL As Short, ByRef Fed As Short)
-		Dim Bec(15) As Single
+		Dim Bec(19) As Single
 		Dim rcTL As Single
 		Dim ranTL As Single
 		Dim nL As Single

@@ -96,11 +96,11 @@ Partial Module Module1
                 ElseIf X_ClosMod = 1 Then
                     ' Modes 1 and 2 differ only in the span constant. Fld marks the frequency
                     ' shown as fixed rather than measured.
-                    Sync0 = XLoS - 50
+                    Sync0 = XLoS
                     Sync1 = Sync0 + L3 / 50
                     Fld = "固定"
                 ElseIf X_ClosMod = 2 Then
-                    Sync0 = XLoS - 50
+                    Sync0 = XLoS
                     Sync1 = Sync0 + L3 / 60
                     Fld = "固定"
                 End If
@@ -318,11 +318,11 @@ Partial Module Module1
 
                 For k As Short = 0 To k0
                     If hn = 1 Then
-                        ' CShort(True) is -1, so a negative real part adds 3 to the angle. The
+                        ' CShort(True) is -1, so a negative real part adds pi to the angle. The
                         ' 1.0E-20 keeps Atan from dividing by zero when the real part is exactly
                         ' 0. The phase is stored only at order 1 and reused for every higher
                         ' order.
-                        V1r(k) = Atan(bV(k, hn) / (AV(k, hn) + 1.0E-20)) - CShort(AV(k, hn) < 0) * 3S
+                        V1r(k) = Atan(bV(k, hn) / (AV(k, hn) + 1.0E-20)) - CShort(AV(k, hn) < 0) * pi
                     End If
 
 
@@ -383,7 +383,7 @@ Partial Module Module1
                         ITSum(NF) = ITSum(NF) + IDt(NF, hn, 2)
                     Next
                     If hn = 1 Then
-                        V1r(2) = Atan(bV(2, hn) / (AV(2, hn) + 1.0E-20)) - CShort(AV(2, hn) < 0) * 3S
+                        V1r(2) = Atan(bV(2, hn) / (AV(2, hn) + 1.0E-20)) - CShort(AV(2, hn) < 0) * pi
                     End If
                     F0 = V1r(2) * hn
 
@@ -449,14 +449,13 @@ Partial Module Module1
             vht = 0   '   電圧総合歪率
             wt0l = 0  '   電力総和 
             va0l = 0  '   力率計算用無効電力
-            ' Maxima start from these floors and are replaced only by larger values. iht starts at
-            ' 2 and squares are added on top, so with no harmonics it ends at Sqrt(2), about
-            ' 1.414.
+            ' Maxima start from these floors and are replaced only by larger values. iht sums the
+            ' squares of the harmonic currents from 0.
             vhm = 1    '   電圧高調波歪率(最大値)
             Hvhm = 0.1  '  1次
 
             For NF As Short = 0 To FidMax
-                iht(NF) = 2  ' 総合歪率 1.5で歪率正常判定　1.8で電流側の非触理由を表示  ※実験中
+                iht(NF) = 0  ' 総合歪率
                 Ihm(NF) = 2  ' 　電流高調波歪率
                 Whm(NF) = 0.5  ' 　総合電力高調波歪率
             Next
@@ -489,6 +488,7 @@ Partial Module Module1
             Next
 
             For NF As Short = 0 To FidMax
+                wt0l = 0 : va0l = 0
                 For hn As Short = 2 To hr
                     ' A zero fundamental current skips all orders for that feeder, leaving iht,
                     ' Ihm and rht(NF) at their earlier values.
@@ -498,8 +498,6 @@ Partial Module Module1
                     If Ihm(NF) < Ih(NF, hn) Then Ihm(NF) = Ih(NF, hn) '  電流高調波歪率の最大値
 
                     Wh(NF, hn) = WT(NF, hn) / WT(NF, 1) * 100  '   高調波総合電力
-                    ' wt0l and va0l are not reset per feeder, so rht(NF) also includes the
-                    ' harmonics of every earlier feeder.
                     wt0l = wt0l + WT(NF, hn)                   ' 総合電力
 
                     va0l = va0l + vrt(NF, hn)  '  無効電力総和

@@ -83,11 +83,11 @@ Partial Module Module1
                         CO = ""
                     End If
                 ElseIf X_ClosMod = 1 Then
-                    C0 = CL400 - 50
+                    C0 = CL400
                     Cm = C0 + Cyc / 50
                     CO = "固定"
                 ElseIf X_ClosMod = 2 Then
-                    C0 = CL400 - 50
+                    C0 = CL400
                     Cm = C0 + Cyc / 60
                     CO = "固定"
                 End If
@@ -304,9 +304,9 @@ Skip:
                     Pwr0(m) = 0
                 Next
                 For n = 0 To k2
-                    ' True converts to -1 in VB, so 3 is added to the angle when the real part is
+                    ' True converts to -1 in VB, so pi is added to the angle when the real part is
                     ' negative; the 1.0E-20 keeps the division defined when AV is zero.
-                    If k = 1 Then V1r(n) = Atan(bV(n, k) / (AV(n, k) + 1.0E-20)) - (AV(n, k) < 0) * 3
+                    If k = 1 Then V1r(n) = Atan(bV(n, k) / (AV(n, k) + 1.0E-20)) - (AV(n, k) < 0) * pi
                     VDt(k, n) = Sqrt(AV(n, k) ^ 2 + bV(n, k) ^ 2)
                     For m = 0 To FidMax
                         IDt(m, k, n) = Sqrt(aI(m, n, k) ^ 2 + bI(m, n, k) ^ 2)
@@ -402,7 +402,7 @@ Skip:
             VHm = 1
             Hvhm = 0.1
             For m = 0 To FidMax
-                Iht(m) = 2
+                Iht(m) = 0
                 Ihm(m) = 2
                 Whm(m) = 1 / 2
             Next
@@ -432,6 +432,7 @@ Skip:
             Next
 
             For m = 0 To FidMax
+                InT = 0 : Spwr = 0
                 For k = 2 To hr
                     ' A zero fundamental leaves the rest of this group unset instead of dividing
                     ' by zero.

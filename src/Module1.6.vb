@@ -191,6 +191,7 @@ Partial Module Module1
                         stsL = RS_wrt(RSAdrs(GPIBCH(trp)), Cmd)
 
                         er = 0
+                        strtm = DateAndTime.Timer
                         Do
                             Rsp = RS_T_Red(GP)
                         Loop Until (Rsp = "1" Or Math.Abs(DateAndTime.Timer - strtm) > 5)
@@ -397,7 +398,7 @@ Datareadkt:
 
                 d(DtCh, i) = Val(Mid(RcvData, pct(CInt(pl(GP, i) - NPt)) + 1, pct(CInt(pl(GP, i) - NPt + 1)) - pct(CInt(pl(GP, i) - NPt)) - 1)) - Cfg
                 i = i + 1
-            Loop While pl(GP, i) - NPt < 40 And i <= P
+            Loop While CInt(pl(GP, i) - NPt) < 40 And i <= P
         Next
 
 RdEnd:

@@ -5,7 +5,8 @@ Partial Module Module1
     ''' <summary>
     ''' Returns channel G's measuring range and sets b to its display magnification. It returns only
     ''' when the magnification reply holds "_" or "X". Otherwise it resets the instrument and
-    ''' repeats both queries, with no retry limit.
+    ''' repeats both queries, until the magnification query gets no reply at all: then it returns
+    ''' Nothing.
     ''' </summary>
     Function Range(ByRef G As Short, ByRef GP As Object, ByRef b As Single) '(カレントチャネル,通信情報構造体ポインタ)
 
@@ -64,7 +65,7 @@ Partial Module Module1
                     StrBuf = RS_T_Red(GP) '#Bデータの受信
                 Loop Until InStr(StrBuf, "1") > 0 Or Math.Abs(DateAndTime.Timer - t) > 1 'ADCの測定終了をチェックする
             End If
-        Loop
+        Loop Until RcvData = ""
     End Function
 
     ''' <summary>
@@ -162,10 +163,9 @@ Partial Module Module1
         Dim j1, k1 As Short
         For k1 = 0 To m
             j1 = n \ 2
-            k = k1 : j = br(k1)
+            k = k1 : j = 0
             For i = 1 To l0
-                ' Adds k1's l0-bit reversal to the value already in br(k1), e.g. l0 = 3, k1 = 6
-                ' (110) adds 3 (011).
+                ' Builds k1's l0-bit reversal, e.g. l0 = 3, k1 = 6 (110) gives 3 (011).
                 j = j + (k Mod 2) * j1
                 k = k \ 2 : j1 = j1 \ 2
             Next i

@@ -128,18 +128,20 @@ Partial Module Module1
                     stsL = RS_tfrin(RSAdrs(GP), 125 * 2 + 3)
                     If k0 > 3 Then Return -1
                     ' Only a negative return leaves the retry loop; otherwise the pointer is reset
-                    ' to the block start and the block requested again after a wait.
+                    ' to the block start and the block requested again after a wait; the read after a
+                    ' fourth failure in a row returns -1.
                     If stsL < 0 Then Exit Do
                     Form03.Label2.Text = "データ転送エラー CH=" & CH & "ﾃﾞｰﾀ位置" & CStr(k2) & "連続エラー数=" & Str(k0) & "受信データ数=" & CStr(stsL)
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:POIN CH" & CH & "," & xx + k2)
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 125")
+                    k0 = k0 + 1
                     ak = 10
                     Call Wait(ak)
                 Loop
                 k0 = 0
                 ' The next block is requested before this one is unpacked; no request follows the
                 ' final block.
-                If k2 < ac2 - xx Then stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 125")
+                If k2 + 125 <= ac2 - xx Then stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 125")
                 For i3 = 0 To 124
                     ' Twelve bits with an offset of 2048, so &H08,&H00 becomes 0 and the range is
                     ' -2048 to 2047.
@@ -157,11 +159,12 @@ Partial Module Module1
                     Form03.Label2.Text = "データ転送エラー CH=" & CH & "ﾃﾞｰﾀ位置" & Str(k2) & "連続エラー数=" & Str(k0) & "受信データ数=" & CStr(stsL)
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:POIN CH" & CH & "," & xx + k2)
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 200")
+                    k0 = k0 + 1
                     ak = 10
                     Call Wait(ak)
                 Loop
                 k0 = 0
-                If k2 < ac2 - xx Then stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 200")
+                If k2 + 200 <= ac2 - xx Then stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 200")
                 If BiTyp(RSAdrs(GP)) = 3 Then
                     For i3 = 0 To 199
                         ' Here the offset is 8192, so bytes &H20,&H00 become 0.
@@ -194,7 +197,7 @@ Partial Module Module1
             a2 = a2 + zzz(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
             s2 = s2 + zzz(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
         Next i0
-        v1 = Math.Sqrt(((a2 ^ 2) - (s2 ^ 2)) / 1)
+        v1 = Math.Sqrt(((a2 ^ 2) + (s2 ^ 2)) / 1)
         ' The window grows one sample at a time while the magnitude rises. The first drop undoes
         ' the last step, and reaching f0 - 150 returns -1.
         While True ' 100%
@@ -207,8 +210,8 @@ Partial Module Module1
                 a2 = a2 + zzz(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
                 s2 = s2 + zzz(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
             Next i0
-            If v1 < Math.Sqrt(((a2 ^ 2) - (s2 ^ 2)) / 1) Then
-                v1 = Math.Sqrt(((a2 ^ 2) - (s2 ^ 2)) / 1)
+            If v1 < Math.Sqrt(((a2 ^ 2) + (s2 ^ 2)) / 1) Then
+                v1 = Math.Sqrt(((a2 ^ 2) + (s2 ^ 2)) / 1)
                 If i3 >= f0 - 150 Then Return -1
             Else
                 i3 = i3 - 1 ' Loop最後の計算をキャンセル
@@ -229,8 +232,8 @@ Partial Module Module1
                     a2 = a2 + zzz(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
                     s2 = s2 + zzz(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
                 Next i0
-                If v1 < Math.Sqrt(((a2 ^ 2) - (s2 ^ 2)) / 1) Then
-                    v1 = Math.Sqrt(((a2 ^ 2) - (s2 ^ 2)) / 1)
+                If v1 < Math.Sqrt(((a2 ^ 2) + (s2 ^ 2)) / 1) Then
+                    v1 = Math.Sqrt(((a2 ^ 2) + (s2 ^ 2)) / 1)
                     ' Shrinking stops with -1 at f0 - 300.
                     If i3 <= f0 - 300 Then Return -1
                 Else
@@ -244,7 +247,11 @@ Partial Module Module1
         Return i3 + 200
     End Function
     Public Sub aver(ByRef acunt As Short)
-        Dim nha, vta4, it2, i1 As Short, vhm0 As Single
+        Dim nha, vta4, it2, i1 As Short
+        ' vhm0 holds the distortion of the reading kept in modes 2 and 3; a saved interval
+        ' (acunt 0) starts it again.
+        Static vhm0 As Single
+        If acunt = 0 Then vhm0 = 0
         ' Mode 0 always restarts the average from the current reading.
         If Q(14) = 0 Then GoTo s03
         If Q(14) = 2 Then
@@ -294,14 +301,16 @@ s03:
         If nha = 0 Then
             If Form01.Option8(4).Checked = True Then nha = 1 Else nha = 2
         End If
+        If Q(14) = 3 Then vhm0 = iht(0) Else vhm0 = vht
         For i1 = 1 To hr Step nha ' nha k1(単相3線:1,256)
             vta(i1) = vt(i1) ' vht
             wtv(i1) = wt0(i1)
             vav(i1) = va0(i1)
+            wti(i1) = 0
             For it2 = 0 To FidMax ' 4/25/2023
                 ita(it2, i1) = IT(it2, i1)
                 wta(it2, i1) = WT(it2, i1)
-                wti(i1) = wt1(it2, i1)
+                wti(i1) = wti(i1) + wt1(it2, i1)
                 vrta(it2, i1) = vrt(it2, i1)
                 vai(it2, i1) = va1(it2, i1)
             Next it2

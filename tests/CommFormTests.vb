@@ -29,4 +29,14 @@ Public Class CommFormTests
             Assert.False(H88xxRS_Net.My.MyProject.Forms.Form01.Visible)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AnEmptyIntervalBoxKeepsTheLastInterval()
+        Using New Rig()
+            Dim f = Rig.Connect(0)
+            f.Text3.Text = "250"
+            f.Text3.Text = ""
+            Assert.Equal(250, f.Timer1.Interval)
+        End Using
+    End Sub
 End Class

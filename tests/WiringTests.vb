@@ -116,6 +116,8 @@ Public Class WiringTests
             Assert.Equal(95.1, Module1.vt(1), 1)
             Assert.Equal(5.0, Module1.vh(5), 1)
             Assert.EndsWith("50.00Hz", s.Label1.Text)
+            ' Each current carries 10 % of fifth harmonic and nothing else.
+            Assert.Contains("I= 10.0%", s.Label1.Text)
             Assert.Equal({"1次", "95.1V", "100.0%", "12.4A", "4.8V", "5.0%"}, seen(2))
             Assert.Equal({"1次", "100.0V", "90.0V", "95.4V"}, seen(3).Take(4))
             Assert.Equal({"1次", "10.0A", "10.0A", "17.3A"}, seen(4).Take(4))
