@@ -41,8 +41,6 @@ Public Class MeasurementTests
             Assert.Equal(10 * Math.Sqrt(1.01), irms(0), 0.02)
             Assert.Equal(17.32 * Math.Sqrt(1.01), irms(1), 0.02)
             Assert.Equal(10 * Math.Sqrt(1.01), irms(2), 0.02)
-            ' The fundamental's angle to the voltage's own fundamental.
-            Assert.Equal(0S, BitConverter.ToInt16(d, 6 + 256 * 4 + 256 * 6))
             Assert.DoesNotContain(File.ReadAllLines(Rig.LogOf(0)), Function(l) l.StartsWith(":FDISK:SAVE"))
         End Using
     End Sub
@@ -89,14 +87,11 @@ Public Class MeasurementTests
     <Fact>
     Public Sub TheWiringCheckRangesEachCurrentPairTogether()
         ' 三相2M: feeder 1's 5 A currents at 30 and 90 degrees give a third of 8.66 A; it saves their mean.
-        ' Feeder 2's 900 and 1000 A on the MR8880 are over the limit at the wiring check. CH2 lags by 200 degrees.
-        Using New Rig(Rig.Waves.Replace("CH2=90@60", "CH2=90@200").Replace("CH3=1", "CH3=0.5").Replace("CH4=1", "CH4=0.5"), {"8808", "MR8880"})
+        ' Feeder 2's 900 and 1000 A on the MR8880 are over the limit at the wiring check.
+        Using New Rig(Rig.Waves.Replace("CH3=1", "CH3=0.5").Replace("CH4=1", "CH4=0.5"), {"8808", "MR8880"})
             Dim out = Output("measure2m.dat")
             Assert.Equal(0, Rig.Measure(out, "2", "two"))
-            Dim d = File.ReadAllBytes(out)
-            Assert.Equal((5 + 5 + 8.66) / 3, BitConverter.ToSingle(d, 6 + 256 * 4), 0.05)
-            ' The fundamental's angle to the voltage's own fundamental (after both feeders' currents and angles) is 0.
-            Assert.Equal(0S, BitConverter.ToInt16(d, 6 + 256 * 4 + 2 * 256 * 6))
+            Assert.Equal((5 + 5 + 8.66) / 3, BitConverter.ToSingle(File.ReadAllBytes(out), 6 + 256 * 4), 0.05)
         End Using
     End Sub
 End Class

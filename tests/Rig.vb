@@ -25,6 +25,8 @@ Friend Class Rig
     Public Sub New(waves As String, models() As String)
         SerialLine.SerialLine.Start()
         H88xxRS_Net.Module1.MaxCh = 0
+        ' A measurement loop that a test left holds fom03go, which starts the next Form03's loop at once.
+        H88xxRS_Net.Module1.fom03go = False
         For i = 0 To models.Length - 1
             File.Delete(LogOf(i))
             Dim far = If(models(i) = "", "cat >/dev/null", $"mono {Path.Combine(Dir, "Recorder.exe")} {models(i)} {LogOf(i)} $WAVES")

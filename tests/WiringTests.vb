@@ -2,9 +2,9 @@ Imports System.IO
 Imports H88xxRS_Net
 
 Public Class WiringTests
-    ''' <summary>Form01 with a named output file, ready to start.</summary>
-    Private Shared Function Ready(rig As Rig) As Form01
-        Dim f = Rig.Settings()
+    ''' <summary>Form01 with a named output file, ready to start, with the recorders of the first n slots.</summary>
+    Private Shared Function Ready(rig As Rig, Optional n As Integer = 1) As Form01
+        Dim f = Rig.Settings(n)
         rig.SaveAs = Path.Combine(Path.GetTempPath(), "wiring.dat")
         File.Delete(rig.SaveAs)
         f.Command10.PerformClick()
@@ -126,5 +126,35 @@ Public Class WiringTests
             Next
             Assert.InRange(CInt(seen(9)(1)), 20, 100000)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub EachFeedersHarmonicPowerAngleIsItsOwn()
+        ' Two feeders in 単相3線 (Main_loop) and 三相2M (Main_Loop3M), CH2 200 degrees behind CH1. Feeder 1's 200 A
+        ' currents carry 60 % of fifth harmonic; feeder 2's are the MR8880's CH1 and CH2, shaped as the voltages, so
+        ' its harmonic power is in phase. The voltages' fundamental is at 0 degrees to itself.
+        For Each m In {1S, 2S}
+            Using rig As New Rig(Rig.Waves.Replace("CH2=90@60", "CH2=90@200").Replace("1@30,5:10/0.5", "20@30,5:60/10").Replace("1@90,5:10/0.5", "20@90,5:60/10"), {"8808", "MR8880"})
+                Dim f = Ready(rig, 2)
+                f.Combo1.SelectedIndex = 1
+                f.Option2(m).Checked = True
+                For i = 1 To 10
+                    f.Command2(1).PerformClick()
+                Next
+                f.Command4.PerformClick()
+                Dim w = H88xxRS_Net.My.MyProject.Forms.Form02
+                Assert.True(Checked(w))
+                w._Command1_1.PerformClick()
+                Dim s = H88xxRS_Net.My.MyProject.Forms.Form03
+                Dim watch As New Timer With {.Interval = 20, .Enabled = True}
+                AddHandler watch.Tick, Sub()
+                                           If s.Label1.Text.StartsWith("基本波") Then Throw New StopLoop()
+                                       End Sub
+                Assert.Throws(Of StopLoop)(Sub() Rig.WaitFor(Function() False, 120))
+                watch.Dispose()
+                FileClose(2)
+                Assert.Equal({0S, 0S}, {Module1.rht(1), Module1.rt0(1)})
+            End Using
+        Next
     End Sub
 End Class
