@@ -85,6 +85,20 @@ Public Class MeasurementTests
     End Sub
 
     <Fact>
+    Public Sub AnInstantaneousReadingSavesTheAngleAnAverageOfItDoes()
+        ' Two feeders with 重畳角保存: a record ends with the current angles, which take every feeder's power.
+        Dim angles = Function(args() As String)
+                         Using New Rig("8808", "MR8880")
+                             Dim out = Output("measureangles.dat")
+                             Assert.Equal(0, Rig.Measure({out, "0", "two", "angles"}.Concat(args).ToArray()))
+                             Dim d = File.ReadAllBytes(out)
+                             Return d.Skip(d.Length - 25 * 2).ToArray()
+                         End Using
+                     End Function
+        Assert.Equal(angles({}), angles({"instant"}))
+    End Sub
+
+    <Fact>
     Public Sub TheWiringCheckRangesEachCurrentPairTogether()
         ' 三相2M: feeder 1's 5 A currents at 30 and 90 degrees give a third of 8.66 A; it saves their mean.
         ' Feeder 2's 900 and 1000 A on the MR8880 are over the limit at the wiring check.
