@@ -129,6 +129,22 @@ Public Class WiringTests
     End Sub
 
     <Fact>
+    Public Sub NineFeedersOnTwentyChannelsAreChecked()
+        ' An 8841 with 16 channels, CH5 to CH16 measuring as CH3 and CH4, then an 8808: feeder 9 is the 8808's CH3 and CH4.
+        Dim waves = Rig.Waves & String.Concat(Enumerable.Range(5, 12).Select(Function(c) $" CH{c}=1@{If(c Mod 2 = 1, 30, 90)},5:10/0.5"))
+        Using rig As New Rig(waves, {"8841", "8808"})
+            Dim f = Ready(rig, 2)
+            f.Combo1.SelectedIndex = 8
+            f.Command4.PerformClick()
+            Dim w = H88xxRS_Net.My.MyProject.Forms.Form02
+            Assert.True(Checked(w))
+            Assert.Equal(10.05, Val(Mid(w.Label2.Text, InStr(w.Label2.Text, "I9t=") + 4)), 0.1)
+            Assert.Empty(rig.Messages)
+            FileClose(2)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EachFeedersHarmonicPowerAngleIsItsOwn()
         ' Two feeders in 単相3線 (Main_loop) and 三相2M (Main_Loop3M), CH2 200 degrees behind CH1. Feeder 1's 200 A
         ' currents carry 60 % of fifth harmonic; feeder 2's are the MR8880's CH1 and CH2, shaped as the voltages, so

@@ -7,6 +7,7 @@
 '
 ' Each channel measures RMS volts of fundamental at phase DEG plus the harmonics given in percent
 ' of it, and starts on RANGE (volts per division). CH1 rises through 0 at the pre-trigger point.
+' The recorder has four input channels, or as many as the highest CHn given.
 Imports System.IO
 
 Module Recorder
@@ -88,7 +89,7 @@ Module Recorder
         Dim arg = If(sp < 0, "", c.Substring(sp + 1).Trim())
         Select Case head
             Case "*IDN?" : Reply("HIOKI," & model & ",0,V1.00")
-            Case "*OPT?" : Reply("1,1,1,1,")
+            Case "*OPT?" : Reply(String.Concat(Enumerable.Repeat("1,", Math.Max(4, If(waves.Count = 0, 0, waves.Keys.Max())))))
             Case "FDISK:FREE?" : Reply(free)
             Case "*OPC?" : Reply("1")
             Case "STAR" : Threading.Thread.Sleep(CInt(shot * tdiv * 1000) + 100)
