@@ -16,6 +16,18 @@ Public Class WiringTests
         Return Rig.WaitFor(Function() w.Label2.Text.EndsWith("結線はこのままでよいですか"), 30)
     End Function
 
+    ''' <summary>Form03, once f's period is ten minutes longer and its wiring check is accepted.</summary>
+    Private Shared Function Measuring(f As Form01) As Form03
+        For i = 1 To 10
+            f.Command2(1).PerformClick()
+        Next
+        f.Command4.PerformClick()
+        Dim w = H88xxRS_Net.My.MyProject.Forms.Form02
+        Assert.True(Checked(w))
+        w._Command1_1.PerformClick()
+        Return H88xxRS_Net.My.MyProject.Forms.Form03
+    End Function
+
     <Fact>
     Public Sub TheWiringCheckMeasuresAndCancelArmsTheRecordersForAnotherStart()
         Using rig As New Rig("8808")
@@ -86,14 +98,7 @@ Public Class WiringTests
         Using rig As New Rig("8808")
             Dim f = Ready(rig)
             f.Text2(0).Text = "1"
-            For i = 1 To 10
-                f.Command2(1).PerformClick()
-            Next
-            f.Command4.PerformClick()
-            Dim w = H88xxRS_Net.My.MyProject.Forms.Form02
-            Assert.True(Checked(w))
-            w._Command1_1.PerformClick()
-            Dim s = H88xxRS_Net.My.MyProject.Forms.Form03
+            Dim s = Measuring(f)
             Assert.True(s.Visible And Module1.fom03go)
             ' Data_print draws on a new image each pass; once a pass has shown one display the next is chosen.
             ' The loop leaves only through End, so a timer's exception takes the test out of it.
@@ -154,14 +159,7 @@ Public Class WiringTests
                 Dim f = Ready(rig, 2)
                 f.Combo1.SelectedIndex = 1
                 f.Option2(m).Checked = True
-                For i = 1 To 10
-                    f.Command2(1).PerformClick()
-                Next
-                f.Command4.PerformClick()
-                Dim w = H88xxRS_Net.My.MyProject.Forms.Form02
-                Assert.True(Checked(w))
-                w._Command1_1.PerformClick()
-                Dim s = H88xxRS_Net.My.MyProject.Forms.Form03
+                Dim s = Measuring(f)
                 Dim watch As New Timer With {.Interval = 20, .Enabled = True}
                 AddHandler watch.Tick, Sub()
                                            If s.Label1.Text.StartsWith("基本波") Then Throw New StopLoop()
