@@ -447,8 +447,6 @@ Partial Module Module1
 
             ' **********  高調波演算 *************
             vht = 0   '   電圧総合歪率
-            wt0l = 0  '   電力総和 
-            va0l = 0  '   力率計算用無効電力
             ' Maxima start from these floors and are replaced only by larger values. iht sums the
             ' squares of the harmonic currents from 0.
             vhm = 1    '   電圧高調波歪率(最大値)
@@ -488,7 +486,8 @@ Partial Module Module1
             Next
 
             For NF As Short = 0 To FidMax
-                wt0l = 0 : va0l = 0
+                wt0l = 0  '   電力総和 
+                va0l = 0  '   力率計算用無効電力
                 For hn As Short = 2 To hr
                     ' A zero fundamental current skips all orders for that feeder, leaving iht,
                     ' Ihm and rht(NF) at their earlier values.

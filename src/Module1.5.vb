@@ -396,8 +396,6 @@ Skip:
                 Next
             Next
             VHt = 0
-            InT = 0   'toltalInput
-            Spwr = 0
             ' These starting values are floors; the maxima below only replace them when exceeded.
             VHm = 1
             Hvhm = 0.1
@@ -432,7 +430,8 @@ Skip:
             Next
 
             For m = 0 To FidMax
-                InT = 0 : Spwr = 0
+                InT = 0   'toltalInput
+                Spwr = 0
                 For k = 2 To hr
                     ' A zero fundamental leaves the rest of this group unset instead of dividing
                     ' by zero.
