@@ -490,7 +490,7 @@ ErrFrm02_Activated:
 		For tikar = 0 To 2 * FidMax + 3 Step 2 - k0
 			' VB converts True to -1, so a negative real part shifts the arctangent by -π to give
 			' the full-circle phase. The 1E-20 keeps the division defined when the real part is 0.
-			Bec(tikar) = Math.Atan(bbec(tikar) / (abec(tikar) + 0.00000000000000000001)) + ((abec(tikar) < 0) * 3.1415925F)
+			Bec(tikar) = Math.Atan(bbec(tikar) / (abec(tikar) + 0.00000000000000000001)) + ((abec(tikar) < 0) * pi)
 		Next tikar
 		If Q(2) <> 2 And Q(2) <> 4 Then
 			y0 = y0R : x0V = x0
@@ -577,7 +577,7 @@ ErrFrm02_Activated:
 		F2_Lin((x1), BountoY, (x2), P, L, c)
 		' Because True is -1, Radian always points from the tip back toward the start, so the two
 		' 50-twip strokes at ±0.5 rad form the arrowhead.
-		Radian = Math.Atan(CShort(y2 - y1) / (CShort(x2 - x1) + 0.00000000000000000001)) + ((x2 >= x1) * 3.1415925F)
+		Radian = Math.Atan(CShort(y2 - y1) / (CShort(x2 - x1) + 0.00000000000000000001)) + ((x2 >= x1) * pi)
 		L = 0
 		F2_Lin((x2), P, (x2 + 50 * Math.Cos(Radian + 0.5)), (P - 50 * Math.Sin(Radian + 0.5)), L, c)
 		F2_Lin((x2), P, (x2 + 50 * Math.Cos(Radian - 0.5)), (P - 50 * Math.Sin(Radian - 0.5)), L, c)

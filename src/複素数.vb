@@ -17,10 +17,10 @@ Module 複素数
     Public Function ImARG(ByRef a As Single, ByRef b As Single) As Single
         ' True is -1, so a<0 adds π when b≥0 and subtracts π when b<0. For a=-1, b=1, the result
         ' is 3π/4.
-        ImARG = Math.Atan(b / (a + 1.0E-20)) - (a < 0) * 3.1415925F * ((b < 0) * 2 + 1)
+        ImARG = Math.Atan(b / (a + 1.0E-20)) - (a < 0) * pi * ((b < 0) * 2 + 1)
     End Function
     Public Function ImAtn(ByRef b As Single, ByRef a As Single) As Single
         ' Arguments are taken as (b, a), and π is always added when a<0, so results reach 3π/2.
-        ImAtn = Math.Atan(b / (a + 1.0E-20)) - (a < 0) * 3.1415925F  'ImAtn=Atn(B/(A+1.0E-20))-(A<0)*PI
+        ImAtn = Math.Atan(b / (a + 1.0E-20)) - (a < 0) * pi  'ImAtn=Atn(B/(A+1.0E-20))-(A<0)*PI
     End Function
 End Module
