@@ -210,7 +210,7 @@ L0:
                 MemCard(k) = 0
             Else
                 ' Converts bytes to MB. For example, 3145728 / 1024 / 1024 = 3.0.
-                MemCard(k) = Val(Val(RcvData) / 1024 / 1024)
+                MemCard(k) = Val(RcvData) / 1024 / 1024
             End If
             Label13(k).Text = VB6.Format(MemCard(k), "#,##0.0MB")
             Wait(500)

@@ -51,9 +51,9 @@ Friend Class Form02
 				Next i
 				For i = 0 To GpSc
 					If BiTyp(i) = 0 Then
-						stsL = RS_wrt(RSAdrs(i), ":FUNM MEM;:CONF:TDIV " & CStr(Rs232cCont.T_Div) & "E-3;:CONF:SHOT " & CStr(Rs232cCont.S_Div))
+						stsL = RS_wrt(RSAdrs(i), ":FUNM MEM;:CONF:TDIV " & Rs232cCont.T_Div & "E-3;:CONF:SHOT " & Rs232cCont.S_Div)
 					Else
-						stsL = RS_wrt(RSAdrs(i), ":DISP:CHAN DISP;:FUNM MEM;:CONF:TDIV " & CStr(Rs232cCont.T_Div) & "E-3;:CONF:SHOT " & CStr(Rs232cCont.S_Div))
+						stsL = RS_wrt(RSAdrs(i), ":DISP:CHAN DISP;:FUNM MEM;:CONF:TDIV " & Rs232cCont.T_Div & "E-3;:CONF:SHOT " & Rs232cCont.S_Div)
 					End If
 					stsL = RS_wrt(RSAdrs(i), ":HEAD OFF")
 				Next i
@@ -62,10 +62,10 @@ Friend Class Form02
 				Me.Cursor = System.Windows.Forms.Cursors.Default
 				Form01.Cursor = System.Windows.Forms.Cursors.Default
 				Me.Visible = False
-				Me.Left = VB6.TwipsToPixelsX((3330))
-				Me.Top = VB6.TwipsToPixelsY((2500))
-				Me.Width = VB6.TwipsToPixelsX((4200))
-				Me.Height = VB6.TwipsToPixelsY((1500))
+				Me.Left = VB6.TwipsToPixelsX(3330)
+				Me.Top = VB6.TwipsToPixelsY(2500)
+				Me.Width = VB6.TwipsToPixelsX(4200)
+				Me.Height = VB6.TwipsToPixelsY(1500)
 				Picture1.Visible = False
 				Label1.Visible = True
 
@@ -139,7 +139,7 @@ Friend Class Form02
 		ReDim vr(19)
 		For i = 0 To GpSc
 			If BiTyp(i) = 0 Or BiTyp(i) = 3 Then
-				stsL = RS_wrt(RSAdrs(i), ":CONF:TDIV " & CStr(Rs232cCont.T_Div) & "E-3;:CONF:FORM DUAL")
+				stsL = RS_wrt(RSAdrs(i), ":CONF:TDIV " & Rs232cCont.T_Div & "E-3;:CONF:FORM DUAL")
 			End If
 		Next i
 
@@ -157,9 +157,9 @@ Friend Class Form02
 				Else
 					VpTxt = ",OFF"
 				End If
-				stsL = RS_wrt(GPIBCH(k), ":DISP:DRAW CH" & CStr(CH(k)) & VpTxt)
-				stsL = RS_wrt(GPIBCH(k), ":DISP:GRAPH CH" & CStr(CH(k)) & "," & CStr(CH(k) \ 3 + 1))
-				stsL = RS_wrt(GPIBCH(k), ":TRIG:KIND CH" & CStr(CH(k)) & ",OFF;*OPC?")
+				stsL = RS_wrt(GPIBCH(k), ":DISP:DRAW CH" & CH(k) & VpTxt)
+				stsL = RS_wrt(GPIBCH(k), ":DISP:GRAPH CH" & CH(k) & "," & CStr(CH(k) \ 3 + 1))
+				stsL = RS_wrt(GPIBCH(k), ":TRIG:KIND CH" & CH(k) & ",OFF;*OPC?")
 				T0 = VB.DateAndTime.Timer
 				Do
 					st = RS_T_Red(GPIBCH(k))
@@ -173,8 +173,8 @@ Friend Class Form02
 					Else
 						fom = "SING"
 					End If
-					stsL = RS_wrt(GPIBCH(k), ":CONF:TDIV " & CStr(Rs232cCont.T_Div) & _
-					 "E-3;:CONF:SHOT " & CStr(Rs232cCont.S_Div) & _
+					stsL = RS_wrt(GPIBCH(k), ":CONF:TDIV " & Rs232cCont.T_Div & _
+					 "E-3;:CONF:SHOT " & Rs232cCont.S_Div & _
 					 ";:CONF:FORM " & fom & ";:DISP:XMAG X1_2;*OPC?")
 					j = 0
 					T0 = VB.DateAndTime.Timer
@@ -189,12 +189,12 @@ Friend Class Form02
 			a = GPIBCH(k)
 			RS_RedDT(a) = ""
 			Vl(k) = Range(CH(k), a, ymg(k))
-			stsL = RS_wrt(GPIBCH(k), ":UNIT:POSI CH" & CStr(CH(k)) & ",50;*OPC?")
+			stsL = RS_wrt(GPIBCH(k), ":UNIT:POSI CH" & CH(k) & ",50;*OPC?")
 			T0 = VB.DateAndTime.Timer
 			Do
 				st = RS_T_Red(GPIBCH(k))
 			Loop Until st = "1" Or Math.Abs(VB.DateAndTime.Timer - T0) > 5
-			stsL = RS_wrt(GPIBCH(k), ":TRIG:KIND CH" & CStr(CH(k)) & ",OFF;*OPC?")
+			stsL = RS_wrt(GPIBCH(k), ":TRIG:KIND CH" & CH(k) & ",OFF;*OPC?")
 			T0 = VB.DateAndTime.Timer
 			Do
 				st = RS_T_Red(GPIBCH(k))
@@ -204,8 +204,8 @@ Friend Class Form02
 		For k = 0 To GpSc
 			If k = 0 Then
 				stsL = RS_wrt(RSAdrs(k), ":TRIG:TIME OFF")
-				stsL = RS_wrt(RSAdrs(k), ":TRIG:KIND CH" & CStr(CH(0)) & ",LEVE")
-				stsL = RS_wrt(RSAdrs(k), ":TRIG:LEVE CH" & CStr(CH(0)) & ",0 ;SLOP CH" & CStr(CH(0)) & ",UP;*OPC?")
+				stsL = RS_wrt(RSAdrs(k), ":TRIG:KIND CH" & CH(0) & ",LEVE")
+				stsL = RS_wrt(RSAdrs(k), ":TRIG:LEVE CH" & CH(0) & ",0 ;SLOP CH" & CH(0) & ",UP;*OPC?")
 			Else
 				stsL = RS_wrt(RSAdrs(k), ":TRIG:EXTE ON;*OPC?")
 			End If
@@ -258,10 +258,10 @@ Friend Class Form02
 			Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 			Picture1.Visible = False
 			Label1.Visible = True
-			Me.Left = VB6.TwipsToPixelsX((3330))
-			Me.Top = VB6.TwipsToPixelsY((2500))
-			Me.Width = VB6.TwipsToPixelsX((4200))
-			Me.Height = VB6.TwipsToPixelsY((1500))
+			Me.Left = VB6.TwipsToPixelsX(3330)
+			Me.Top = VB6.TwipsToPixelsY(2500)
+			Me.Width = VB6.TwipsToPixelsX(4200)
+			Me.Height = VB6.TwipsToPixelsY(1500)
 			a = 0
 			If BiTyp(a) = 0 Then
 				' Sample indices for the frequency search use 80 samples per division on type 0
@@ -346,12 +346,12 @@ Friend Class Form02
 		ITxt = ""
 		For vxL = 0 To FidMax
 			ITxt = ITxt & "入力電流,I" & Mid(Str(vxL + 1), 2) & "r=" & _
-			 VB6.Format(vr(CShort(vxL * 2 + 2)) * CT(CShort(vxL)) / Ir(CShort(vxL)), " ####0.0A") & " ,I" & Mid(Str(vxL + 1), 2) & "t=" & VB6.Format(vr(CShort(vxL * 2 + 3)) * CT(CShort(vxL)) / Ir(CShort(vxL)), " ####0.0A") & vbCr
+			 VB6.Format(vr(vxL * 2 + 2) * CT(vxL) / Ir(vxL), " ####0.0A") & " ,I" & Mid(Str(vxL + 1), 2) & "t=" & VB6.Format(vr(vxL * 2 + 3) * CT(vxL) / Ir(vxL), " ####0.0A") & vbCr
 		Next vxL
-		Me.Left = VB6.TwipsToPixelsX((1000))
-		Me.Top = VB6.TwipsToPixelsY((800))
-		Me.Width = VB6.TwipsToPixelsX((7500))
-		Me.Height = VB6.TwipsToPixelsY((6500))
+		Me.Left = VB6.TwipsToPixelsX(1000)
+		Me.Top = VB6.TwipsToPixelsY(800)
+		Me.Width = VB6.TwipsToPixelsX(7500)
+		Me.Height = VB6.TwipsToPixelsY(6500)
 		Picture1.Visible = True
 		Label1.Visible = False
 		' Replacing the image makes each activation draw on a blank bitmap.
@@ -462,10 +462,10 @@ ErrFrm02_Activated:
 	End Sub
 
 	Private Sub Form02_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		Me.Left = VB6.TwipsToPixelsX((3330))
-		Me.Top = VB6.TwipsToPixelsY((2500))
-		Me.Width = VB6.TwipsToPixelsX((4200))
-		Me.Height = VB6.TwipsToPixelsY((1500))
+		Me.Left = VB6.TwipsToPixelsX(3330)
+		Me.Top = VB6.TwipsToPixelsY(2500)
+		Me.Width = VB6.TwipsToPixelsX(4200)
+		Me.Height = VB6.TwipsToPixelsY(1500)
 	End Sub
 	Private Sub vectol2(ByRef abec() As Single, ByRef bbec() As Single, ByRef becr As Single, ByRef k0 As Single, ByRef x0 As Short, ByRef y0 As Short, ByRef Q() As Short, ByRef vbL As Short, ByRef Fed As Short)
 		Dim Bec(19) As Single
@@ -577,7 +577,7 @@ ErrFrm02_Activated:
 		F2_Lin((x1), BountoY, (x2), P, L, c)
 		' Because True is -1, Radian always points from the tip back toward the start, so the two
 		' 50-twip strokes at ±0.5 rad form the arrowhead.
-		Radian = Math.Atan(CShort(y2 - y1) / (CShort(x2 - x1) + 0.00000000000000000001)) + ((x2 >= x1) * pi)
+		Radian = Math.Atan((y2 - y1) / (x2 - x1 + 0.00000000000000000001)) + ((x2 >= x1) * pi)
 		L = 0
 		F2_Lin((x2), P, (x2 + 50 * Math.Cos(Radian + 0.5)), (P - 50 * Math.Sin(Radian + 0.5)), L, c)
 		F2_Lin((x2), P, (x2 + 50 * Math.Cos(Radian - 0.5)), (P - 50 * Math.Sin(Radian - 0.5)), L, c)
@@ -597,11 +597,11 @@ ErrFrm02_Activated:
 		P = New System.Drawing.Pen(System.Drawing.ColorTranslator.FromOle(VB.QBColor(col)))
 		' Dr_S is cast to DashStyle: 0 is solid and 2 is dotted.
 		P.DashStyle = Dr_S
-		x1 = CShort(x1 / 15)
-		y1 = CShort(y1 / 15)
-		x2 = CShort(x2 / 15)
-		y2 = CShort(y2 / 15)
-		gra.DrawLine(P, CInt(x1), CInt(y1), CInt(x2), CInt(y2))
+		x1 = x1 / 15
+		y1 = y1 / 15
+		x2 = x2 / 15
+		y2 = y2 / 15
+		gra.DrawLine(P, x1, y1, x2, y2)
 	End Sub
 
 	Private Function AutoGraphics(ByVal picSource As PictureBox) As System.Drawing.Graphics

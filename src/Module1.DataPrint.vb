@@ -72,26 +72,26 @@ Partial Module Module1
                         F03_Col = 0
                         ' Label position in pixels. For FedNo 3 and ln 1 this is x = 58*8 = 464
                         ' and y = 22*15 = 330.
-                        Call cha(F03_Col, CShort(FedNo * 16 + 10) * CShort(8), CShort(12 + ln * 10) * CShort(15), Str(i) + "次")
+                        Call cha(F03_Col, (FedNo * 16 + 10) * 8, (12 + ln * 10) * 15, Str(i) + "次")
                     Next
                 Next
                 F03_Col = 10
-                Call cha(F03_Col, CShort(584), CShort(256), "V1")
+                Call cha(F03_Col, 584, 256, "V1")
                 F03_Col = 11
-                Call cha(F03_Col, CShort(608), CShort(256), "I1")
+                Call cha(F03_Col, 608, 256, "I1")
                 ' Legend entries appear only for phases that are drawn: the second when k0 > 0,
                 ' the third when Q(2) is 2 or 4.
                 If (k0 > 0) Then
                     F03_Col = 12
-                    Call cha(F03_Col, CShort(584), CShort(272), "V2")
+                    Call cha(F03_Col, 584, 272, "V2")
                     F03_Col = 13
-                    Call cha(F03_Col, CShort(608), CShort(272), "I2")
+                    Call cha(F03_Col, 608, 272, "I2")
                 End If
                 If (Q(2) = 2 Or Q(2) = 4) Then
                     F03_Col = 8
-                    Call cha(F03_Col, CShort(584), CShort(288), "V3")
+                    Call cha(F03_Col, 584, 288, "V3")
                     F03_Col = 6
-                    Call cha(F03_Col, CShort(608), CShort(288), "I3")
+                    Call cha(F03_Col, 608, 288, "I3")
                 End If
                 Form03.Picture1.Refresh()
                 GoTo L2
@@ -103,8 +103,8 @@ Partial Module Module1
             Call Grprint(xd, yd, ttl, vhm, vh)
             xd = 50 : yd = 340
             F03_Col = 0
-            xr = CShort((xd + 100))
-            yo = CShort((yd - 155))
+            xr = xd + 100
+            yo = yd - 155
             Call cha(F03_Col, xr, yo, "高次電圧歪み率(%)")
             Form03.F3_Lin(xd, yd, 250, -130, F03_Ds, F03_Col, "B")
             ' Sets the y-axis top (Vt1) and tick step (Vt2). For example, Hvhm 23.7 gives 30 with
@@ -120,31 +120,31 @@ Partial Module Module1
             If (Hvhm < 0.05) Then Vt2 = 0.01 : Vt1 = 0.05
             F03_Ds = 2
             For hv = 0 To Vt1 Step Vt2
-                yr = CShort((hv / Vt1 * -130 + yd))
-                xr = CShort((xd - 40))
-                yo = CShort((yr - 15))
+                yr = hv / Vt1 * -130 + yd
+                xr = xd - 40
+                yo = yr - 15
                 Call cha(F03_Col, xr, yo, Str(hv))
-                Form03.F3_Lin(xd, yr, CShort((xd + 250)), yr, F03_Ds, 8, "")
+                Form03.F3_Lin(xd, yr, CShort(xd + 250), yr, F03_Ds, 8, "")
             Next
             F03_Ds = 0
             ' Orders 50 to 99 sit 5 px apart, so the 50 bars span the 250 px axis. Even orders are
             ' drawn 2 px wide and odd orders 4 px wide.
             For hv = 50 To 99
-                yr = CShort((vh(hv) / Vt1 * -130))
+                yr = vh(hv) / Vt1 * -130
                 If (hv Mod 2 = 0) Then
                     xb = 0 : xa = 2 : F03_Col = 12
                 Else
                     xb = 1 : xa = 4 : F03_Col = 1
                 End If
-                Form03.F3_Lin(CShort((xd + (hv - 49) * 5 - xa / 2)), yd, xa, yr, F03_Ds, F03_Col, "BF")
+                Form03.F3_Lin(CShort(xd + (hv - 49) * 5 - xa / 2), yd, xa, yr, F03_Ds, F03_Col, "BF")
                 ' A gridline and label are drawn where hv+1 is divisible by 6, that is at orders
                 ' 53, 59, ... 95.
                 If ((hv + 1) Mod 6 = 0) Then
                     F03_Col = 0 : F03_Ds = 2
-                    Form03.F3_Lin(CShort((xd + (hv - 49) * 5)), yd, CShort(xd + (hv - 49) * 5), CShort(yd - 130), F03_Ds, 8, "")
+                    Form03.F3_Lin(CShort(xd + (hv - 49) * 5), yd, CShort(xd + (hv - 49) * 5), CShort(yd - 130), F03_Ds, 8, "")
                     F03_Ds = 0
                     If (xw = 0) Then
-                        xr = CShort((xd + ((hv - 49) * 5) - 6)) : yo = CShort((yd - 10))
+                        xr = xd + ((hv - 49) * 5) - 6 : yo = yd - 10
                         ' Str puts a leading space in front of positive numbers, and Mid(...,2)
                         ' removes it.
                         Call cha(F03_Col, xr, yo, Mid(Str(hv), 2))
@@ -159,7 +159,7 @@ Partial Module Module1
             Call GrIprint(xd, yd, ttl, Ihm(FedCh))
             xd = 370 : yd = 340
             F03_Col = 0
-            xr = CShort((xd + 100)) : yo = CShort((yd - 155))
+            xr = xd + 100 : yo = yd - 155
             Call cha(F03_Col, xr, yo, "位　相　角(ﾟ)")
             Form03.F3_Lin(xd, yd, 250, -130, F03_Ds, F03_Col, "B")
             Vt1 = 360
@@ -167,14 +167,14 @@ Partial Module Module1
             ' The 0 to 360 axis is labelled -180 to 180, so a zero angle falls on the middle line
             ' at yd-65.
             For hv = 0 To Vt1 Step 90
-                yr = CShort((hv / Vt1 * -130 + yd))
-                xr = CShort((xd - 50)) : yo = CShort((yr - 15))
+                yr = hv / Vt1 * -130 + yd
+                xr = xd - 50 : yo = yr - 15
                 Call cha(F03_Col, xr, yo, Str(hv - 180))
-                Form03.F3_Lin(xd, yr, CShort((xd + 250)), yr, F03_Ds, 8, "")
+                Form03.F3_Lin(xd, yr, CShort(xd + 250), yr, F03_Ds, 8, "")
             Next
             F03_Ds = 0
             For hv = 1 To 49
-                yr = CShort((Rt(FedCh, hv) / 360 * -130))
+                yr = Rt(FedCh, hv) / 360 * -130
                 If (Rt(FedCh, hv) > 45 Or Rt(FedCh, hv) < -135) Then
                     F03_Col = 12
                 Else
@@ -190,13 +190,13 @@ Partial Module Module1
                 End If
                 ' 2/(7-(hv Mod 2)*6) is 2 for odd orders and 2/7 for even ones. Odd bars are
                 ' therefore 4 px wide, and even bars round to 1 px.
-                Form03.F3_Lin(CShort((xd + hv * 5 - 2 / (7 - (hv Mod 2) * 6))), y0, CShort((2 * (2 / (7 - (hv Mod 2) * 6)))), Math.Abs(yr), F03_Ds, F03_Col, "BF")
+                Form03.F3_Lin(CShort(xd + hv * 5 - 2 / (7 - (hv Mod 2) * 6)), y0, CShort(2 * (2 / (7 - (hv Mod 2) * 6))), Math.Abs(yr), F03_Ds, F03_Col, "BF")
                 If ((hv + 1) Mod 6 = 0) Then
                     F03_Col = 0 : F03_Ds = 2
                     Form03.F3_Lin(CShort(xd + hv * 5), yd, CShort(xd + hv * 5), CShort(yd - 130), F03_Ds, 8, "")
                     F03_Ds = 0
                     If (xw = 0) Then
-                        xr = CShort(xd + hv * 5 - 6) : yo = CShort(yd - 10)
+                        xr = xd + hv * 5 - 6 : yo = yd - 10
                         Call cha(F03_Col, xr, yo, Mid(Str(hv), 2))
                     End If
                 End If

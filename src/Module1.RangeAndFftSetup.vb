@@ -76,7 +76,7 @@ Partial Module Module1
         Dim lbl As Short
 
         'グラフ枠と目盛
-        cha(F03_Col, CShort(x0 + 100), CShort(y0 - 147), kcha)
+        cha(F03_Col, x0 + 100, y0 - 147, kcha)
         Form03.F3_Lin(CShort(x0), CShort(y0), 250, -130, F03_Ds, F03_Col, "B")
         Dim hm2 As Single
         ' Rounds up to the next multiple of 10, e.g. hm = 23 gives a 0-30 scale labelled every 10.
@@ -108,7 +108,7 @@ Partial Module Module1
             If ((i + 1) Mod 6) = 0 Then
                 F03_Ds = 2 : Form03.F3_Lin(CShort(x0 + i * 5), CShort(y0), CShort(x0 + i * 5), CShort(y0 - 130), F03_Ds, 8, "")
                 F03_Ds = 0
-                If lbl = 0 Then cha(F03_Col, CShort(x0 + i * 5 - 6), CShort(y0 + 2), Mid(Str(i), 2))
+                If lbl = 0 Then cha(F03_Col, x0 + i * 5 - 6, y0 + 2, Mid(Str(i), 2))
             End If
         Next i
     End Sub

@@ -5,7 +5,7 @@ Partial Module Module1
         Dim y1r, y2r As Short
         y1r = 400 - y1
         y2r = 400 - y2
-        F03_Ds = CShort(L)
+        F03_Ds = L
         Form03.F3_Lin(x1, y1r, x2, y2r, F03_Ds, c, "")
         Dim th As Single
         ' CShort(True) is -1 in VB, so th is shifted by -pi when x2 >= x1 and the barbs point back
@@ -153,7 +153,7 @@ Partial Module Module1
 
                 'イベントエラー
                 If stsL > 0 Then
-                    Debug.Print("要求err; ") : J = CInt((CSE + 210))
+                    Debug.Print("要求err; ") : J = CSE + 210
                     GoTo ModeOUT
                 End If
 
@@ -198,7 +198,7 @@ Partial Module Module1
 
                         If er > 3 Then GoTo RtnAbtErr1
 
-                        J = CInt(CSE - CSt)
+                        J = CSE - CSt
 
                         GoTo ModeOUT
                     End If
@@ -233,14 +233,14 @@ Partial Module Module1
                     For n = 0 To 199
                         ' This is a big-endian 16-bit value offset by &H2000. For example
                         ' &H20,&H10 gives 16.
-                        Bdtdc(J + n) = CInt(Bdt(n * 2 + 3) * 256 + Bdt(n * 2 + 4) - &H2000)
+                        Bdtdc(J + n) = Bdt(n * 2 + 3) * 256 + Bdt(n * 2 + 4) - &H2000
                     Next
                 Else
                     For n = 0 To 199
                         ' This is a 12-bit signed sample: the low 3 bits of the first byte are the
                         ' high part and bit 3 is the sign. For example &H0F,&HFF gives
                         ' (7-8)*256+255 = -1.
-                        Bdtdc(J + n) = CInt((Bdt(n * 2 + 3) And &H7) - (Bdt(n * 2 + 3) And &H8)) * &H100 + CInt(Bdt(n * 2 + 4))
+                        Bdtdc(J + n) = ((Bdt(n * 2 + 3) And &H7) - (Bdt(n * 2 + 3) And &H8)) * &H100 + Bdt(n * 2 + 4)
                     Next
                 End If
 ModeOUT:
@@ -252,7 +252,7 @@ ModeOUT:
                 ' 120 gives 105.
                 d(jj, i) = Bdtdc(Int(pl(GP, i))) + ((Bdtdc(Int(pl(GP, i)) + 1) - Bdtdc(Int(pl(GP, i)))) * (pl(GP, i) - Int(pl(GP, i))))
                 ' Peak absolute value for this channel, stored in mxd(trp).
-                If mx < Math.Abs(d(jj, i)) Then mx = CInt(Math.Abs(d(jj, i)))
+                If mx < Math.Abs(d(jj, i)) Then mx = Math.Abs(d(jj, i))
             Next
             mxd(trp) = mx
             Application.DoEvents()

@@ -131,7 +131,7 @@ Partial Module Module1
                     ' to the block start and the block requested again after a wait; the read after a
                     ' fourth failure in a row returns -1.
                     If stsL < 0 Then Exit Do
-                    Form03.Label2.Text = "データ転送エラー CH=" & CH & "ﾃﾞｰﾀ位置" & CStr(k2) & "連続エラー数=" & Str(k0) & "受信データ数=" & CStr(stsL)
+                    Form03.Label2.Text = "データ転送エラー CH=" & CH & "ﾃﾞｰﾀ位置" & k2 & "連続エラー数=" & Str(k0) & "受信データ数=" & stsL
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:POIN CH" & CH & "," & xx + k2)
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 125")
                     k0 = k0 + 1
@@ -156,7 +156,7 @@ Partial Module Module1
                     stsL = RS_tfrin(RSAdrs(GP), 200 * 2 + 3)
                     If k0 > 3 Then Return -1
                     If stsL < 0 Then Exit Do
-                    Form03.Label2.Text = "データ転送エラー CH=" & CH & "ﾃﾞｰﾀ位置" & Str(k2) & "連続エラー数=" & Str(k0) & "受信データ数=" & CStr(stsL)
+                    Form03.Label2.Text = "データ転送エラー CH=" & CH & "ﾃﾞｰﾀ位置" & Str(k2) & "連続エラー数=" & Str(k0) & "受信データ数=" & stsL
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:POIN CH" & CH & "," & xx + k2)
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 200")
                     k0 = k0 + 1
@@ -197,7 +197,7 @@ Partial Module Module1
             a2 = a2 + zzz(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
             s2 = s2 + zzz(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
         Next i0
-        v1 = Math.Sqrt(((a2 ^ 2) + (s2 ^ 2)) / 1)
+        v1 = Math.Sqrt(a2 ^ 2 + s2 ^ 2)
         ' The window grows one sample at a time while the magnitude rises. The first drop undoes
         ' the last step, and reaching f0 - 150 returns -1.
         While True ' 100%
@@ -210,8 +210,8 @@ Partial Module Module1
                 a2 = a2 + zzz(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
                 s2 = s2 + zzz(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
             Next i0
-            If v1 < Math.Sqrt(((a2 ^ 2) + (s2 ^ 2)) / 1) Then
-                v1 = Math.Sqrt(((a2 ^ 2) + (s2 ^ 2)) / 1)
+            If v1 < Math.Sqrt(a2 ^ 2 + s2 ^ 2) Then
+                v1 = Math.Sqrt(a2 ^ 2 + s2 ^ 2)
                 If i3 >= f0 - 150 Then Return -1
             Else
                 i3 = i3 - 1 ' Loop最後の計算をキャンセル
@@ -232,8 +232,8 @@ Partial Module Module1
                     a2 = a2 + zzz(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
                     s2 = s2 + zzz(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
                 Next i0
-                If v1 < Math.Sqrt(((a2 ^ 2) + (s2 ^ 2)) / 1) Then
-                    v1 = Math.Sqrt(((a2 ^ 2) + (s2 ^ 2)) / 1)
+                If v1 < Math.Sqrt(a2 ^ 2 + s2 ^ 2) Then
+                    v1 = Math.Sqrt(a2 ^ 2 + s2 ^ 2)
                     ' Shrinking stops with -1 at f0 - 300.
                     If i3 <= f0 - 300 Then Return -1
                 Else
@@ -355,9 +355,9 @@ s03:
             Loop Until stsL < 0
             For n = 0 To 199
                 If BiTyp(GP) = 3 Then
-                    s(k + n) = CInt(Bdt(n * 2 + 3) * 256 + Bdt(n * 2 + 4) - &H2000)
+                    s(k + n) = Bdt(n * 2 + 3) * 256 + Bdt(n * 2 + 4) - &H2000
                 Else
-                    s(k + n) = CInt((Bdt(n * 2 + 3) And &H7) - (Bdt(n * 2 + 3) And &H8)) * &H100 + CInt(Bdt(n * 2 + 4))
+                    s(k + n) = ((Bdt(n * 2 + 3) And &H7) - (Bdt(n * 2 + 3) And &H8)) * &H100 + Bdt(n * 2 + 4)
                 End If
             Next
         Next

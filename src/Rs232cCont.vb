@@ -85,7 +85,7 @@ Module Rs232cCont
         CommForm.Timer1.Enabled = True
         Dim IBC1 As Integer
         Do
-            IBC = RS_InBufferCount(CShort(Adrs))
+            IBC = RS_InBufferCount(Adrs)
             If IBC = (RedCnt - 1) Then
                 Select Case Adrs
                     Case 0
