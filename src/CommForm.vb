@@ -269,7 +269,6 @@ L1:
         For i As Short = 0 To 3
             ' The recorder address equals the slot index 0 to 3.
             RSAdrs(i) = i
-            RSAdrs(i) = i
         Next i
 
         Dim ports() As String = IO.Ports.SerialPort.GetPortNames()

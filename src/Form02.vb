@@ -25,7 +25,6 @@ Friend Class Form02
 		Dim dtr As String
 		Dim T0 As Single
 		Dim i As Short
-		Dim t As Short
 		Select Case Index
 			Case 1
 				FFT演算初期値計算()
@@ -35,11 +34,9 @@ Friend Class Form02
 			Case Else
 				Form01.Visible = True
 				For i = 0 To GpSc
-					t = 500
-					Rs232cCont.Wait(t)
+					Rs232cCont.Wait(500)
 					stsL = RS_wrt(RSAdrs(i), ":ABORT")
-					t = 200
-					Rs232cCont.Wait(t)
+					Rs232cCont.Wait(200)
 					stsL = RS_wrt(RSAdrs(i), ":TRIG:MODE SING;*OPC?")
 					T0 = VB.DateAndTime.Timer
 					RS_BCls(i)
@@ -75,9 +72,7 @@ Friend Class Form02
 	Private Sub Form02_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 		Static T0 As Single
 		Dim i As Short
-		Dim t As Short
 		Static mx As Short
-		Const ON_BorderWidth As Short = 4150
 		Dim st As String
 		Dim a As Single
 		Dim idk As Short
@@ -121,8 +116,6 @@ Friend Class Form02
 		ReDim pl(GpSc, P + 1)
 		ReDim fti(P)
 		ReDim r(P)
-		Dim Bor_Width As Short
-		Bor_Width = ON_BorderWidth
 		' Q(2) values 2 and 4 give k0 = 1, and 3 gives 0. Loops use Step 2 - k0, so with k0 = 0
 		' only even channels are visited.
 		If Q(2) < 2 Then
@@ -238,15 +231,13 @@ Friend Class Form02
 		' The other recorders are started first and given 2 s to arm on the external trigger.
 		' Recorder 0 then starts and stops, triggering on CH(0) rising through 0 as set above.
 		Do
-			t = 1000
-			Rs232cCont.Wait((t))
+			Rs232cCont.Wait(1000)
 			If GpSc >= 1 Then
 				For a = 1 To GpSc
 					stsL = RS_wrt(a, ":STAR")
 				Next a
 			End If
-			t = 2000
-			Rs232cCont.Wait((t))
+			Rs232cCont.Wait(2000)
 			stsL = RS_wrt(RSAdrs(0), ":STAR;:STOP;*OPC?")
 			T0 = VB.DateAndTime.Timer
 			Rs232cCont.RS_BCls(0)
@@ -435,8 +426,7 @@ op1:
 		Next u
 
 		stsL = RS_wrt(RSAdrs(a), ":ABORT")
-		t = 200
-		Rs232cCont.Wait(t)
+		Rs232cCont.Wait(200)
 		stsL = RS_wrt(RSAdrs(a), ":TRIG:MODE SING")
 		If dsw01 > 0 Then
 			stsL = RS_wrt(RSAdrs(a), ":STAR;STOP;*OPC?")

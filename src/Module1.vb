@@ -106,7 +106,7 @@ Partial Module Module1
 
     Public Function x_clos2(ByRef f0 As Short, ByRef CH As Short, ByRef GP As Short, ByRef ST2 As Single) As Object
         Call RS_ByIN(RSAdrs(GP))
-        Dim xx, X, ak, i0, i3, k0, k2 As Short
+        Dim xx, X, i0, i3, k0, k2 As Short
         Dim zzz(f0 + 300) As Short, ac2 As Short
         Dim s1, s2, s3, IS1, a2, v0, v1 As Single
         X = 0 ' CH
@@ -135,8 +135,7 @@ Partial Module Module1
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:POIN CH" & CH & "," & xx + k2)
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 125")
                     k0 = k0 + 1
-                    ak = 10
-                    Call Wait(ak)
+                    Call Wait(10)
                 Loop
                 k0 = 0
                 ' The next block is requested before this one is unpacked; no request follows the
@@ -160,8 +159,7 @@ Partial Module Module1
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:POIN CH" & CH & "," & xx + k2)
                     stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 200")
                     k0 = k0 + 1
-                    ak = 10
-                    Call Wait(ak)
+                    Call Wait(10)
                 Loop
                 k0 = 0
                 If k2 + 200 <= ac2 - xx Then stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 200")

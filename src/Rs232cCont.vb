@@ -204,19 +204,19 @@ Module Rs232cCont
         Select Case CH
             Case 0
                 If CommForm.SerialPort1.BytesToRead > 0 Then
-                    Dim DT1 As String = CommForm.SerialPort1.ReadExisting
+                    CommForm.SerialPort1.ReadExisting()
                 End If
             Case 1
                 If CommForm.SerialPort2.BytesToRead > 0 Then
-                    Dim DT1 As String = CommForm.SerialPort2.ReadExisting
+                    CommForm.SerialPort2.ReadExisting()
                 End If
             Case 2
                 If CommForm.SerialPort3.BytesToRead > 0 Then
-                    Dim DT1 As String = CommForm.SerialPort3.ReadExisting
+                    CommForm.SerialPort3.ReadExisting()
                 End If
             Case 3
                 If CommForm.SerialPort4.BytesToRead > 0 Then
-                    Dim DT1 As String = CommForm.SerialPort4.ReadExisting
+                    CommForm.SerialPort4.ReadExisting()
                 End If
         End Select
         ' Pending text is discarded too, so the next read starts at fresh data. A CH outside 0 to
