@@ -106,10 +106,9 @@ Partial Module Module1
 
     Public Function x_clos2(ByRef f0 As Short, ByRef CH As Short, ByRef GP As Short, ByRef ST2 As Single) As Object
         Call RS_ByIN(RSAdrs(GP))
-        Dim xx, X, i0, i3, k0, k2 As Short
-        Dim zzz(f0 + 300) As Short, ac2 As Short
-        Dim s1, s2, s3, IS1, a2, v0, v1 As Single
-        X = 0 ' CH
+        Dim xx, i0, i3, k0, k2 As Short
+        Dim samples(f0 + 300) As Short, ac2 As Short
+        Dim s1, s2, a2, v1 As Single
         xx = 0
 
         ac2 = f0 + 50
@@ -118,7 +117,7 @@ Partial Module Module1
         If BiTyp(GP) Then
             ''8/29/2023
             stsL = RS_ByWrt(RSAdrs(GP), ":MEM:BDAT? 125")
-            ' Blocks run up to ac2 = f0 + 50. zzz holds f0 + 300 samples, so the overrun of the
+            ' Blocks run up to ac2 = f0 + 50. samples holds f0 + 300 values, so the overrun of the
             ' last block (at most f0 + 249) still fits.
             For k2 = 0 To ac2 - xx Step 125
                 If stsL > 0 Then Debug.Print("要求err") : Return -1
@@ -144,7 +143,7 @@ Partial Module Module1
                 For i3 = 0 To 124
                     ' Twelve bits with an offset of 2048, so &H08,&H00 becomes 0 and the range is
                     ' -2048 to 2047.
-                    zzz(i3 + k2) = (Bdt(i3 * 2 + 3) And 15) * 256 + Bdt(i3 * 2 + 4) - 2048
+                    samples(i3 + k2) = (Bdt(i3 * 2 + 3) And 15) * 256 + Bdt(i3 * 2 + 4) - 2048
                 Next i3
             Next k2
         Else '' 8/29/2023 配列数値と転送数2バイトのため要注意「-」 PU3などACの時
@@ -166,14 +165,14 @@ Partial Module Module1
                 If BiTyp(RSAdrs(GP)) = 3 Then
                     For i3 = 0 To 199
                         ' Here the offset is 8192, so bytes &H20,&H00 become 0.
-                        zzz(i3 + k2) = Bdt(i3 * 2 + 3) * 256 + Bdt(i3 * 2 + 4) - 8192
+                        samples(i3 + k2) = Bdt(i3 * 2 + 3) * 256 + Bdt(i3 * 2 + 4) - 8192
                     Next i3
                 Else
                     For i3 = 0 To 199
                         ' The first byte's low 3 bits minus its bit 3 give a signed nibble from -8
                         ' to 7, so each sample is a signed 12-bit value from -2048 to 2047; bytes
                         ' &H0F,&HFF give -1 * 256 + 255 = -1.
-                        zzz(i3 + k2) = ((Bdt(i3 * 2 + 3) And 7) - (Bdt(i3 * 2 + 3) And 8)) * 256 + Bdt(i3 * 2 + 4)
+                        samples(i3 + k2) = ((Bdt(i3 * 2 + 3) And 7) - (Bdt(i3 * 2 + 3) And 8)) * 256 + Bdt(i3 * 2 + 4)
                     Next i3
                 End If
             Next k2
@@ -183,17 +182,14 @@ Partial Module Module1
         s1 = 6.283185
         ' ST2 is ByRef, so the caller receives the window start of 200.
         ST2 = 200 ' ch2Trig
-        v0 = 0
         i3 = f0 - 200
         a2 = 0
-        IS1 = 0
         s2 = 0
-        s3 = 0
         ' Sine and cosine sums over i3 samples test i3 as one period; the magnitude v1 peaks when
         ' i3 matches the signal period.
         For i0 = ST2 To ST2 + i3 - 1
-            a2 = a2 + zzz(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
-            s2 = s2 + zzz(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
+            a2 = a2 + samples(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
+            s2 = s2 + samples(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
         Next i0
         v1 = Math.Sqrt(a2 ^ 2 + s2 ^ 2)
         ' The window grows one sample at a time while the magnitude rises. The first drop undoes
@@ -201,12 +197,10 @@ Partial Module Module1
         While True ' 100%
             a2 = 0
             s2 = 0
-            s3 = 0
             i3 = i3 + 1
-            IS1 = 0
             For i0 = ST2 To ST2 + i3 - 1
-                a2 = a2 + zzz(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
-                s2 = s2 + zzz(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
+                a2 = a2 + samples(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
+                s2 = s2 + samples(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
             Next i0
             If v1 < Math.Sqrt(a2 ^ 2 + s2 ^ 2) Then
                 v1 = Math.Sqrt(a2 ^ 2 + s2 ^ 2)
@@ -223,12 +217,10 @@ Partial Module Module1
             While True ' 0%
                 a2 = 0
                 s2 = 0
-                s3 = 0
                 i3 = i3 - 1 ' 必要
-                IS1 = 0
                 For i0 = ST2 To ST2 + i3 - 1
-                    a2 = a2 + zzz(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
-                    s2 = s2 + zzz(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
+                    a2 = a2 + samples(i0) * Math.Sin(s1 * (i0 - ST2) / i3)
+                    s2 = s2 + samples(i0) * Math.Cos(s1 * (i0 - ST2) / i3)
                 Next i0
                 If v1 < Math.Sqrt(a2 ^ 2 + s2 ^ 2) Then
                     v1 = Math.Sqrt(a2 ^ 2 + s2 ^ 2)
