@@ -564,13 +564,13 @@ ErrFrm02_Activated:
 		' picture's downward y.
 		BountoY = 3750 - y1
 		P = 3750 - y2
-		F2_Lin((x1), BountoY, (x2), P, L, c)
+		F2_Lin(x1, BountoY, x2, P, L, c)
 		' Because True is -1, Radian always points from the tip back toward the start, so the two
 		' 50-twip strokes at ±0.5 rad form the arrowhead.
 		Radian = Math.Atan((y2 - y1) / (x2 - x1 + 0.00000000000000000001)) + ((x2 >= x1) * pi)
 		L = 0
-		F2_Lin((x2), P, (x2 + 50 * Math.Cos(Radian + 0.5)), (P - 50 * Math.Sin(Radian + 0.5)), L, c)
-		F2_Lin((x2), P, (x2 + 50 * Math.Cos(Radian - 0.5)), (P - 50 * Math.Sin(Radian - 0.5)), L, c)
+		F2_Lin(x2, P, x2 + 50 * Math.Cos(Radian + 0.5), P - 50 * Math.Sin(Radian + 0.5), L, c)
+		F2_Lin(x2, P, x2 + 50 * Math.Cos(Radian - 0.5), P - 50 * Math.Sin(Radian - 0.5), L, c)
 	End Sub
 	Private Sub Picture1_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 		Dim Button As Short = eventArgs.Button \ &H100000
